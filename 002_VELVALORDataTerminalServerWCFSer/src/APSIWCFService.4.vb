@@ -1,0 +1,416 @@
+Imports VELVALOR.DataTerminal.Server.Core
+Imports VELVALOR.DataTerminal.Server.WCFService.Enums
+Imports VELVALOR.DataTerminal.Server.WCFService.Classes
+Imports System.Data.OleDb
+Imports System.ServiceModel
+Imports Newtonsoft.Json
+Imports System.Text.RegularExpressions
+
+
+Partial Public Class APSIWCFService
+    Implements IAPSIWCFService
+
+#Region "Přidání balíku na expedici"
+    ''' <summary>
+    ''' Adds one parcel row to shipment IDExpedice with the next position and a generated
+    ''' barcode. The result is OK, WebServicePasswordFailed, NotFound, or Error carrying the
+    ''' exception text.
+    ''' </summary>
+    Public Function AddExpeditionBalik(WebServicePassword As String, IDExpedice As Integer, KodBaleni As String, Vaha As Decimal, Delka As Double, Sirka As Double, Vyska As Double, VratnyObal As Boolean, Stohovatelny As Boolean, Poznamka As String) As AddExpeditionBalikResponse Implements IAPSIWCFService.AddExpeditionBalik
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call AddExpeditionBalik [WebServicePassword : " & WebServicePassword & "] , [IDExpedice : " & IDExpedice & "] , [KodBaleni : " & KodBaleni & "] , [Vaha : " & Vaha.ToString & "] , [Delka : " & Delka & "], [Sirka : " & Sirka & "], [Vyska : " & Vyska & "], [VratnyObal : " & VratnyObal.ToString & "], [Stohovatelny : " & Stohovatelny.ToString & "], [Poznamka : " & Poznamka & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New AddExpeditionBalikResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+            ' The password is checked before the shipment lookup, so a wrong password gets the
+            ' same answer whether or not IDExpedice exists.
+            If Not (VerifyExpeditionExistByIDExpedice(IDExpedice, False)) Then Return New AddExpeditionBalikResponse(StatusInfo.NotFound, "NotFound")
+
+            ' Generate uniq key bal
+            Dim sGUID As String = Guid.NewGuid().ToString.ToUpper
+
+            ' Generove barcode
+            Dim genBarcodeResponse As GenerateBalikBarcodeResponse = Me.GenerateBalikBarcode(IDExpedice, sGUID)
+            ' A failed barcode returns before the INSERT, so nothing is written for this call.
+            If genBarcodeResponse.Status <> GenerateBalikStatus.OK Then Return New AddExpeditionBalikResponse(StatusInfo.Error, "Barcode generate error" & vbNewLine & genBarcodeResponse.ErrorText)
+
+            SQLCommand.CommandText = "INSERT INTO exped_bl (hl_ai, por_bal,kod_baleni, kg_brutto, delka_cm, sirka_cm, vyska_cm," _
+            & "vrat_obal, stoh, barcode, poznampl,zapis,id,barva,bold,mark) values ( ?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?) "
+
+            SQLCommand.Parameters.Add("@p1", Data.OleDb.OleDbType.Integer).Value = IDExpedice
+            ' The position is one more than the highest por_bal of this shipment. A shipment
+            ' with no parcels gives NULL there, which Val turns into 0, so the first parcel
+            ' gets 1. A read error there also returns 0, so it likewise yields 1.
+            SQLCommand.Parameters.Add("@p2", Data.OleDb.OleDbType.Integer).Value = GetBalikPoradi(IDExpedice) + 1
+            SQLCommand.Parameters.Add("@p3", Data.OleDb.OleDbType.BSTR).Value = KodBaleni
+            SQLCommand.Parameters.Add("@p4", Data.OleDb.OleDbType.Decimal).Value = Vaha
+            SQLCommand.Parameters.Add("@p5", Data.OleDb.OleDbType.Double).Value = Delka
+            SQLCommand.Parameters.Add("@p6", Data.OleDb.OleDbType.Double).Value = Sirka
+            SQLCommand.Parameters.Add("@p7", Data.OleDb.OleDbType.Double).Value = Vyska
+            ' The two flags are stored as integers 1 or 0, not as booleans.
+            SQLCommand.Parameters.Add("@p8", Data.OleDb.OleDbType.Integer).Value = IIf(VratnyObal, 1, 0)
+            SQLCommand.Parameters.Add("@p9", Data.OleDb.OleDbType.Integer).Value = IIf(Stohovatelny, 1, 0)
+            SQLCommand.Parameters.Add("@p10", Data.OleDb.OleDbType.BSTR).Value = genBarcodeResponse.BarCode
+            SQLCommand.Parameters.Add("@p11", Data.OleDb.OleDbType.BSTR).Value = Poznamka
+            ' zapis takes the server's local time at the moment of insert.
+            SQLCommand.Parameters.Add("@p12", Data.OleDb.OleDbType.DBTimeStamp).Value = Now
+            ' The GUID that seeded the barcode is stored as the row id, so the id and the
+            ' first ten barcode characters come from the same value.
+            SQLCommand.Parameters.Add("@p13", Data.OleDb.OleDbType.BSTR).Value = sGUID
+            SQLCommand.Parameters.Add("@p14", Data.OleDb.OleDbType.Integer).Value = 0
+            SQLCommand.Parameters.Add("@p15", Data.OleDb.OleDbType.Integer).Value = 0
+            SQLCommand.Parameters.Add("@p16", Data.OleDb.OleDbType.Boolean).Value = False
+
+            SQLCommand.ExecuteNonQuery()
+
+            Return New AddExpeditionBalikResponse(StatusInfo.OK, "")
+
+        Catch ex As Exception
+            Debug.ErrorLogger("AddExpeditionBalik", ex.ToString)
+            Return New AddExpeditionBalikResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            ' Finally runs on every exit, including the early returns above.
+            Me.Close(SQLCommand)
+        End Try
+
+    End Function
+
+
+#End Region
+
+#Region "Balik"
+
+    Private Function GetBalikPoradi(ByVal IDExpedice As Long) As Integer
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetBalikPoradi [IDExpedice : " & IDExpedice & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Try
+
+            SQLCommand.CommandText = "SELECT max(por_bal) from EXPED_BL WHERE hl_ai = " & IDExpedice
+            ' Val of NULL & "" is 0, so a shipment with no parcels and a query error both
+            ' return 0.
+            Return Val(SQLCommand.ExecuteScalar & "")
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetBalikPoradi", ex.ToString)
+            Return 0
+        Finally
+            Me.Close(SQLCommand)
+        End Try
+
+    End Function
+
+    Private Function GetBalikPocetCelkem(ByVal IDExpedice As Long) As Integer
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetBalikPoradi [IDExpedice : " & IDExpedice & "]")
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Try
+
+            ' This counts parcel rows for the shipment and gives 0 when there are none or on
+            ' error.
+            SQLCommand.CommandText = "SELECT count(hl_ai) as pocet from EXPED_BL WHERE hl_ai = " & IDExpedice
+            Return Val(SQLCommand.ExecuteScalar & "")
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetBalikPocetCelkem", ex.ToString)
+            Return 0
+        Finally
+            Me.Close(SQLCommand)
+        End Try
+
+    End Function
+
+    Private Function GetFakturaVariabSymbol(ByVal IDDoklad As Long) As String
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetFakturaVariable [IDDoklad : " & IDDoklad & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+        Dim SQLDataReader As OleDbDataReader = Nothing
+
+        Try
+
+            SQLCommand.CommandText = "SELECT vs from FAKT_HL WHERE doklad = " & IDDoklad
+            SQLDataReader = SQLCommand.ExecuteReader()
+
+            ' Only the first matching row is used.
+            If SQLDataReader.Read Then
+                Return Trim(SQLDataReader("vs") & "")
+            Else
+                ' If there is no invoice row, the document number itself serves as the symbol.
+                ' A query error instead returns an empty string.
+                Return IDDoklad.ToString
+            End If
+
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetFakturaVariabSymbol", ex.ToString)
+            Return ""
+        Finally
+            Me.Close(SQLDataReader, SQLCommand)
+        End Try
+
+    End Function
+
+    Private Function GetBalikDoprava(ByVal KDruh As String, ByVal IDDoklad As Long) As BalikDoprava
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetBalikDoprava [KDRUH : " & KDruh & "] [IDDoklad : " & IDDoklad & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+        Dim SQLDataReader As OleDbDataReader = Nothing
+
+        Try
+
+            ' Only OBJ and FAK set a query. Any other kind leaves CommandText empty, so
+            ' ExecuteReader throws and the catch returns the Ceska_Posta default. A Nothing
+            ' KDruh fails in ToUpper and ends the same way.
+            Select Case KDruh.ToUpper
+                Case "OBJ" : SQLCommand.CommandText = "SELECT doprava,o_id from OBJED_HL WHERE doklad = " & IDDoklad
+                Case "FAK" : SQLCommand.CommandText = "SELECT doprava,o_id from FAKT_HL WHERE doklad = " & IDDoklad
+            End Select
+
+            SQLDataReader = SQLCommand.ExecuteReader()
+
+            If SQLDataReader.Read = True Then
+                ' A null or non-numeric doprava becomes 0 before it is mapped.
+                Dim NeoshipDoprava As Core.Enums.NeoshipDopravy = Me.GetNeoshipDopravaID(Val(SQLDataReader("doprava") & ""))
+                Dim OID As String = Trim(SQLDataReader("o_id") & "")
+                ' An o_id shorter than 2 characters is treated as absent.
+                If OID.Length < 2 Then OID = ""
+                Return New BalikDoprava(NeoshipDoprava, OID)
+            Else
+                ' A missing document and a failed query both give Ceska_Posta with an empty
+                ' O_ID, so callers cannot tell them apart.
+                Return New BalikDoprava(Core.Enums.NeoshipDopravy.Ceska_Posta, "")
+            End If
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetBalikDoprava", ex.ToString)
+            Return New BalikDoprava(Core.Enums.NeoshipDopravy.Ceska_Posta, "")
+        Finally
+            Me.Close(SQLDataReader, SQLCommand)
+        End Try
+
+    End Function
+
+    Private Function GetBalikDoprava_ReferenceNumber(ByVal RefNumber As String) As BalikDoprava
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetBalikDoprava_ReferenceNumber [RefNumber : " & RefNumber & "]")
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+        Dim SQLDataReader As OleDbDataReader = Nothing
+        Try
+            ' Only digits with optional surrounding whitespace reach the query. Anything else,
+            ' including Nothing or an empty string, gets Ceska_Posta with no O_ID.
+            If Not Regex.IsMatch(RefNumber & "", "^\s*\d+\s*$") Then Return New BalikDoprava(Core.Enums.NeoshipDopravy.Ceska_Posta, "")
+            ' This looks for orders by document number and for invoices by variable symbol.
+            ' UNION drops duplicate codes, and when both match, the higher doprava code wins.
+            SQLCommand.CommandText = "select top 1 * FROM ( select doprava from objed_hl where doklad = " & RefNumber & " union select doprava from fakt_hl where vs = " & RefNumber & " ) DTBL ORDER BY doprava DESC "
+            SQLDataReader = SQLCommand.ExecuteReader()
+            If SQLDataReader.Read = True Then
+                Dim NeoshipDoprava As Core.Enums.NeoshipDopravy = Me.GetNeoshipDopravaID(Val(SQLDataReader("doprava") & ""))
+                Return New BalikDoprava(NeoshipDoprava, "")
+            Else
+                Return New BalikDoprava(Core.Enums.NeoshipDopravy.Ceska_Posta, "")
+            End If
+        Catch ex As Exception
+            Debug.ErrorLogger("GetBalikDoprava_ReferenceNumber", ex.ToString)
+            Return New BalikDoprava(Core.Enums.NeoshipDopravy.Ceska_Posta, "")
+        Finally
+            Me.Close(SQLDataReader, SQLCommand)
+        End Try
+    End Function
+
+    Private Function GenerateBalikBarcode(ByVal IDExpedice As Long, ByVal IDPolozka As String) As GenerateBalikBarcodeResponse
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GenerateBalikBarcode [IDExpedice : " & IDExpedice & "] , [IDPolozka : " & IDPolozka & "]")
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+        Dim SQLDataReader As OleDbDataReader = Nothing
+
+        Try
+
+            SQLCommand.CommandText = "SELECT k_druh,k_doklad FROM EXPED_HL WHERE ai = " & IDExpedice
+            SQLDataReader = SQLCommand.ExecuteReader()
+
+            Dim ResultBalik As New GenerateBalikBarcodeResponse
+
+            If SQLDataReader.Read = True Then
+
+                Dim KDruh As String = Trim(SQLDataReader("k_druh") & "")
+                ' A null or non-numeric k_doklad becomes 0, so the barcode then ends in "0".
+                Dim KDoklad As Long = Val(SQLDataReader("k_doklad") & "")
+
+                ' The barcode is the first 10 characters of the GUID once everything but
+                ' letters and digits is stripped, followed by the document kind and number.
+                ' For example, "3F2504E0-4F89-11D3-9A0C-0305E82C3301" with "fak" and 1234
+                ' gives "3F2504E04F" & "fak" & "1234", which is uppercased below to
+                ' "3F2504E04FFAK1234".
+                Dim strBarcode As String = Mid(Regex.Replace(IDPolozka, "[^A-Ža-ž0-9]", ""), 1, 10) & Trim(KDruh) & KDoklad.ToString
+
+                ResultBalik.BarCode = strBarcode.ToUpper
+                ResultBalik.ErrorText = ""
+                ResultBalik.Status = GenerateBalikStatus.OK
+            Else
+
+                ResultBalik.BarCode = ""
+                ResultBalik.ErrorText = "Expedice not found in DB"
+                ResultBalik.Status = GenerateBalikStatus.Error
+            End If
+
+            Return ResultBalik
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GenerateBalikBarcode", ex.ToString)
+            Dim ResultBalik As New GenerateBalikBarcodeResponse
+            ResultBalik.BarCode = ""
+            ResultBalik.ErrorText = ex.ToString
+            ResultBalik.Status = GenerateBalikStatus.Error
+
+            Return ResultBalik
+
+        Finally
+            Me.Close(SQLDataReader, SQLCommand)
+        End Try
+    End Function
+
+#End Region
+
+#Region "Collector - Přijímaní"
+
+    Public Function GetPrijemka(WebServicePassword As String, IDDoklad As Long) As GetPrijemkaResponse Implements IAPSIWCFService.GetPrijemka
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetPrijemka [WebServicePassword : " & WebServicePassword & "] , [IDDoklad : " & IDDoklad & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Dim SQLDataReader As OleDbDataReader = Nothing
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New GetPrijemkaResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed", Nothing)
+
+            ' The LEFT JOIN keeps a header that has no items. POCET is the sum of item
+            ' quantities, not the number of lines, and a NULL sum becomes 0 through Val.
+            SQLCommand.CommandText = "SELECT DAVKA,PRIJ_HL.DOKLAD,PARTNER,FIRMA,POZNAMKA, DOD_FAK, DTBL.POCET FROM PRIJ_HL LEFT JOIN (SELECT Doklad, SUM(MNOZSTVI) As POCET FROM  PRIJ_PL WHERE DOKLAD = " & IDDoklad & " GROUP BY Doklad ) DTBL ON DTBL.DOKLAD  = PRIJ_HL.DOKLAD WHERE PRIJ_HL.DOKLAD =" & IDDoklad
+            SQLDataReader = SQLCommand.ExecuteReader()
+
+
+            If SQLDataReader.Read = True Then
+                Dim ResultBalik As New Prijemka(Trim(SQLDataReader("DAVKA") & ""), Val(SQLDataReader("DOKLAD") & ""), Val(SQLDataReader("PARTNER") & ""), Trim(SQLDataReader("FIRMA") & ""), Trim(SQLDataReader("POZNAMKA") & ""), Trim(SQLDataReader("DOD_FAK") & ""), Val(SQLDataReader("POCET") & ""))
+                Return New GetPrijemkaResponse(StatusInfo.OK, "", ResultBalik)
+            Else
+                ' The response is NotFound only when the PRIJ_HL header row is missing.
+                Return New GetPrijemkaResponse(StatusInfo.NotFound, "NotFound", Nothing)
+            End If
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetPrijemka", ex.ToString)
+            Return New GetPrijemkaResponse(StatusInfo.Error, ex.ToString, Nothing)
+        Finally
+            Me.Close(SQLDataReader, SQLCommand)
+        End Try
+    End Function
+
+    Public Function SetExpediceKontrolaRucneVsechnyPolozky(WebServicePassword As String, IDDoklad As Long, Hodnota As Boolean) As UpdateKontrolaRucneStatusResponse Implements IAPSIWCFService.SetExpediceKontrolaRucneVsechnyPolozky
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SetExpediceKontrolaRucneVsechnyPolozky [WebServicePassword : " & WebServicePassword & "] , [IDDoklad : " & IDDoklad & "] , [Hodnota : " & Hodnota.ToString & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New UpdateKontrolaRucneStatusResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+
+            ' This sets kontrola_r on every item of shipment HL_AI = IDDoklad. When no rows
+            ' match, the call still returns OK.
+            If Hodnota = True Then
+                SQLCommand.CommandText = "UPDATE EXPED_PL SET kontrola_r=1 WHERE HL_AI=" & IDDoklad
+            Else
+                SQLCommand.CommandText = "UPDATE EXPED_PL SET kontrola_r=0 WHERE HL_AI=" & IDDoklad
+            End If
+
+            SQLCommand.ExecuteNonQuery()
+            Return New UpdateKontrolaRucneStatusResponse(StatusInfo.OK, "")
+
+        Catch ex As Exception
+            Debug.ErrorLogger("SetExpediceKontrolaRucneVsechnyPolozky", ex.ToString)
+            Return New UpdateKontrolaRucneStatusResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Me.Close(SQLCommand)
+        End Try
+    End Function
+
+    Public Function SetPrijemkaKontrolaRucneVsechnyPolozky(WebServicePassword As String, IDDoklad As Long, Hodnota As Boolean) As UpdateKontrolaRucneStatusResponse Implements IAPSIWCFService.SetPrijemkaKontrolaRucneVsechnyPolozky
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SetPrijemkaKontrolaRucneVsechnyPolozky [WebServicePassword : " & WebServicePassword & "] , [IDDoklad : " & IDDoklad & "] , [Hodnota : " & Hodnota.ToString & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New UpdateKontrolaRucneStatusResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+
+            If Hodnota = True Then
+                ' This sets kontrola_r on every item of receipt IDDoklad. When no rows match,
+                ' the call still returns OK.
+                SQLCommand.CommandText = "UPDATE PRIJ_PL SET kontrola_r=1 WHERE DOKLAD=" & IDDoklad
+            Else
+                SQLCommand.CommandText = "UPDATE PRIJ_PL SET kontrola_r=0 WHERE DOKLAD=" & IDDoklad
+            End If
+
+            SQLCommand.ExecuteNonQuery()
+            Return New UpdateKontrolaRucneStatusResponse(StatusInfo.OK, "")
+
+        Catch ex As Exception
+            Debug.ErrorLogger("SetPrijemkaKontrolaRucneVsechnyPolozky", ex.ToString)
+            Return New UpdateKontrolaRucneStatusResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Me.Close(SQLCommand)
+        End Try
+    End Function
+
+    Public Function SetPredPrijemkaKontrolaRucneVsechnyPolozky(WebServicePassword As String, IDDoklad As Long, Hodnota As Boolean) As UpdateKontrolaRucneStatusResponse Implements IAPSIWCFService.SetPredPrijemkaKontrolaRucneVsechnyPolozky
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SetPredPrijemkaKontrolaRucneVsechnyPolozky [WebServicePassword : " & WebServicePassword & "] , [IDDoklad : " & IDDoklad & "] , [Hodnota : " & Hodnota.ToString & "]")
+
+        Dim SQLCommand = New OleDbCommand
+        SQLCommand.Connection = Me.Connection
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New UpdateKontrolaRucneStatusResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+
+            If Hodnota = True Then
+                ' This sets kontrola_r on every item of pre-receipt IDDoklad. When no rows
+                ' match, the call still returns OK.
+                SQLCommand.CommandText = "UPDATE predp_pl SET kontrola_r=1 WHERE DOKLAD=" & IDDoklad
+            Else
+                SQLCommand.CommandText = "UPDATE predp_pl SET kontrola_r=0 WHERE DOKLAD=" & IDDoklad
+            End If
+
+            SQLCommand.ExecuteNonQuery()
+            Return New UpdateKontrolaRucneStatusResponse(StatusInfo.OK, "")
+
+        Catch ex As Exception
+            Debug.ErrorLogger("SetPredPrijemkaKontrolaRucneVsechnyPolozky", ex.ToString)
+            Return New UpdateKontrolaRucneStatusResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Me.Close(SQLCommand)
+        End Try
+    End Function
+
+
+#End Region
+
+End Class
