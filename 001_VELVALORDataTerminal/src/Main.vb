@@ -6,7 +6,7 @@ Public Class Main
             ' Uses the first audio device only. If the device has none, the index throws and the
             ' Catch below ends startup without opening the main form.
             Core.Current.SymbolAudio = New Symbol.Audio.StandardAudio(Symbol.Audio.Device.AvailableDevices(0))
-            Core.Current.ApplicationPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
+            Core.Current.ApplicationPath = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
             Core.Current.AppSettings = Core.Settings.UI.LoadAppSettings()
             Core.Current.ZebraSettings = Core.Settings.UI.LoadZebraSettings()
             Dim ti As New Symbol.ResourceCoordination.TerminalInfo()

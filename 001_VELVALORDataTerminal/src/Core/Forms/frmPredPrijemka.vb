@@ -49,7 +49,7 @@ Public Class frmPredPrijemka
         iCSVData = New Text.StringBuilder
         Dim Response As GetPredPrijemkaDetailsResponse = Current.WebService.GetPredPrijemkaDetails(Current.AppSettings.WebServicePassword, iPredPrijemkaDokladID)
         ' On a failed load nothing is assigned, and the item fields stay unset.
-        If Response.Status <> WebServiceDataTypes.StatusInfo.OK Then
+        If Response.Status <> StatusInfo.OK Then
             [Error].Show("Chyba při načítání předpříjemky." & vbNewLine & Response.ErrorText)
             Exit Sub
         End If
@@ -195,7 +195,7 @@ Public Class frmPredPrijemka
             If iPredPrijemkaItemsForCheck Is Nothing Then
                 Dim response As WriteCSVDataResponse = Current.WebService.WriteCSVData(Current.AppSettings.WebServicePassword, _
                                                                                    "PREDP_" & iPredPrijemka.Doklad & ".txt", iCSVData.ToString)
-                If response.Status <> WebServiceDataTypes.StatusInfo.OK Then
+                If response.Status <> StatusInfo.OK Then
                     [Error].Show("Nastala chyba při zápisu CSV dat předpříjemky" & vbNewLine & response.ErrorText)
                 End If
                 Me.TopMost = False
@@ -476,7 +476,7 @@ Vyhodnoceni:
 
                     Dim response As UpdatePredPrijemkaPolozkaResponse = Current.WebService.UpdatePredPrijemkaPolozka(Current.AppSettings.WebServicePassword, _
                                                                                        PredPrijemkaItem.IDDB, TypPolozky, Mnozstvi, Current.AppSettings.UserID)
-                    If response.Status <> WebServiceDataTypes.StatusInfo.OK Then
+                    If response.Status <> StatusInfo.OK Then
                         [Error].Show("Nastala chyba při updatu stavu položky předpříjemky." & vbNewLine & response.ErrorText)
                     End If
 
@@ -553,7 +553,7 @@ Vyhodnoceni:
                 If Warning Then
                     Dim response As WriteCSVDataResponse = Current.WebService.WriteCSVData(Current.AppSettings.WebServicePassword, _
                                                                                        "PREDP_" & iPredPrijemka.Doklad & ".txt", iCSVData.ToString)
-                    If response.Status <> WebServiceDataTypes.StatusInfo.OK Then
+                    If response.Status <> StatusInfo.OK Then
                         [Error].Show("Nastala chyba při zápisu CSV dat předpříjemky" & vbNewLine & response.ErrorText)
                     End If
                 End If

@@ -374,9 +374,9 @@ Public Class frmScanCSVList
         If btnOdeslat.Enabled Then
             ' The server file name is the identifier plus ".txt". The body is the same text that
             ' Save writes.
-            Dim res As Net.WebServiceVELVALOR.WriteCSVDataResponse = Current.WebService.WriteCSVData(Current.AppSettings.WebServicePassword, iCustomerIdent & ".txt", GetCSVData())
+            Dim res As WriteCSVDataResponse = Current.WebService.WriteCSVData(Current.AppSettings.WebServicePassword, iCustomerIdent & ".txt", GetCSVData())
             Select Case res.Status
-                Case Net.WebServiceVELVALOR.StatusInfo.OK
+                Case StatusInfo.OK
                     Hardware.Sound.PlayWavTone(Hardware.Sound.SoundType.OK)
                     ShowTextDetail("Data úspěšně odeslány na VELVALOR server.", "Odesílání dat")
                     ' The form closes only on OK. On any other status it stays open, so the list

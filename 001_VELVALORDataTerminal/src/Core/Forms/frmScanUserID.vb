@@ -52,7 +52,7 @@ Public Class frmScanUserID
                     Current.AppSettings.UserID = xUserID
                     Current.AppSettings.UserName = xRespwponse.UserInfo.Jmeno
                     ' Saved only after both values are set, so they are stored together.
-                    Settings.UI.SaveAppSettings()
+                    Core.Settings.UI.SaveAppSettings()
                     CloseForm()
                 Case Else
                     btnWarning.Visible = True

@@ -588,4 +588,63 @@ Public Class ZebraSettings
         End Set
     End Property
 End Class
+
+''' <summary>
+''' The terminal's settings from config.cfg; only the logged-in user changes while the program runs.
+''' </summary>
+Public Class AppSettings
+    Public ReadOnly Property WebServiceHostName As String
+    Public ReadOnly Property WebServiceTCPPort As Integer
+    Public ReadOnly Property WebServicePassword As String
+    Public Property UserName As String
+    Public Property UserID As Integer
+    Public ReadOnly Property Sklad As Integer
+    Public ReadOnly Property LogOutUserAfterAppEnd As Boolean
+    Public ReadOnly Property DisableSleepMode As Boolean
+    Public ReadOnly Property AutoConfirmOnePieceOfGood As Boolean
+    Public ReadOnly Property CSVDelimiter As String
+    Public ReadOnly Property PoziceUzivatele As Integer
+    Public ReadOnly Property PozicePrijemka As Integer
+    Public ReadOnly Property PozicePredprijemka As Integer
+    Public ReadOnly Property PoziceExpedice As Integer
+    Public ReadOnly Property TerminalName As String
+    Public ReadOnly Property EnableUserDefinedBarCodes As Boolean
+    Public ReadOnly Property PrijemkaObjednavky As Boolean
+
+    Public Sub New(ByVal WebServiceHostName As String, _
+                   ByVal WebServiceTCPPort As Integer, _
+                   ByVal WebServicePassword As String, _
+                   ByVal UserName As String, _
+                   ByVal UserID As Integer, _
+                   ByVal Sklad As Integer, _
+                   ByVal LogOutUserAfterAppEnd As Boolean, _
+                   ByVal DisableSleepMode As Boolean, _
+                   ByVal AutoConfirmOnePieceOfGood As Boolean, _
+                   ByVal CSVDelimiter As String, _
+                   ByVal PoziceUzivatele As Integer, _
+                   ByVal PozicePrijemka As Integer, _
+                   ByVal PozicePredprijemka As Integer, _
+                   ByVal PoziceExpedice As Integer, _
+                   ByVal TerminalName As String, _
+                   ByVal EnableUserDefinedBarCodes As Boolean, _
+                   ByVal PrijemkaObjednavky As Boolean)
+        Me.WebServiceHostName = WebServiceHostName
+        Me.WebServiceTCPPort = WebServiceTCPPort
+        Me.WebServicePassword = WebServicePassword
+        Me.UserName = UserName
+        Me.UserID = UserID
+        Me.Sklad = Sklad
+        Me.LogOutUserAfterAppEnd = LogOutUserAfterAppEnd
+        Me.DisableSleepMode = DisableSleepMode
+        Me.AutoConfirmOnePieceOfGood = AutoConfirmOnePieceOfGood
+        Me.CSVDelimiter = CSVDelimiter
+        Me.PoziceUzivatele = PoziceUzivatele
+        Me.PozicePrijemka = PozicePrijemka
+        Me.PozicePredprijemka = PozicePredprijemka
+        Me.PoziceExpedice = PoziceExpedice
+        Me.TerminalName = TerminalName
+        Me.EnableUserDefinedBarCodes = EnableUserDefinedBarCodes
+        Me.PrijemkaObjednavky = PrijemkaObjednavky
+    End Sub
+End Class
 End Namespace

@@ -1,6 +1,6 @@
 Namespace Core.Strings
-Public Class Strings
-    Public Shared Function RemoveNonAsciiCharacter(ByVal input As String) As String
+Public Module Strings
+    Public Function RemoveNonAsciiCharacter(ByVal input As String) As String
         Dim ptrn As String = "[^A-Ža-ž0-9 \.,\?'""!@#\$%\^&\*\(\)-_=\+;:<>\/\\\|\}\{\[\]`~]*"
         Return System.Text.RegularExpressions.Regex.Replace(input, ptrn, "")
     End Function
@@ -10,7 +10,7 @@ Public Class Strings
     ''' digits. Example: "ABC12345X" with 4 gives 12345. An empty remainder or StartPozition below 1
     ''' gives -1.
     ''' </summary>
-    Public Shared Function GetIDFromBarCodeStringLong(ByVal Input As String, ByVal StartPozition As Integer) As Long
+    Public Function GetIDFromBarCodeStringLong(ByVal Input As String, ByVal StartPozition As Integer) As Long
         Try
             Dim sInput As String = Trim(Mid(Trim(Input), StartPozition))
             Return CLng(Val(Mid(sInput, 1, sInput.Length - 1)))
@@ -22,7 +22,7 @@ Public Class Strings
     ''' <summary>
     ''' Values beyond Integer range overflow and give -1.
     ''' </summary>
-    Public Shared Function GetIDFromBarCodeStringInteger(ByVal Input As String, ByVal StartPozition As Integer) As Integer
+    Public Function GetIDFromBarCodeStringInteger(ByVal Input As String, ByVal StartPozition As Integer) As Integer
         Try
             Dim sInput As String = Trim(Mid(Trim(Input), StartPozition))
             Return CInt(Val(Mid(sInput, 1, sInput.Length - 1)))
@@ -31,5 +31,5 @@ Public Class Strings
         End Try
     End Function
 
-End Class
+End Module
 End Namespace

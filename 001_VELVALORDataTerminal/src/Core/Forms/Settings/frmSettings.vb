@@ -130,14 +130,14 @@ Public Class frmSettings
 
     Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
         Try
-            Dim lProxy As New VELVALOR.DataTerminal.Core.DTWCFService.APSIWCFServiceClient(New System.ServiceModel.BasicHttpBinding(), New System.ServiceModel.EndpointAddress("http://" & Trim(txtWebServiceServer.Text) & ":" & Val(txtTCPPort.Text) & "/APSIWCFService/"))
-            Dim lResponse As VELVALOR.DataTerminal.Core.DTWCFService.GetTestDataResponse = lProxy.GetTestData(txtWCFPassword.Text)
+            Dim lProxy As New VELVALOR.DataTerminal.APSIWCFServiceClient(New System.ServiceModel.BasicHttpBinding(), New System.ServiceModel.EndpointAddress("http://" & Trim(txtWebServiceServer.Text) & ":" & Val(txtTCPPort.Text) & "/APSIWCFService/"))
+            Dim lResponse As VELVALOR.DataTerminal.GetTestDataResponse = lProxy.GetTestData(txtWCFPassword.Text)
             Select Case lResponse.Status
-                Case VELVALOR.DataTerminal.Core.DTWCFService.TestStatusInfo.OK
+                Case VELVALOR.DataTerminal.TestStatusInfo.OK
                     MsgBox("Komunikace OK" & Chr(13) + Chr(10) + "Verze WCF : " & lResponse.Version & Chr(13) + Chr(10) & "Adresář VELVALOR : " & lResponse.VELVALORDirectory & Chr(13) + Chr(10) & "Licence VELVALOR : " & lResponse.VELVALORLicenceOwner)
-                Case VELVALOR.DataTerminal.Core.DTWCFService.TestStatusInfo.WebServicePasswordFailed
+                Case VELVALOR.DataTerminal.TestStatusInfo.WebServicePasswordFailed
                     MsgBox("Chyba komunikace. Nesprávné heslo webové služby.")
-                Case VELVALOR.DataTerminal.Core.DTWCFService.TestStatusInfo.VELVALORDataReadError
+                Case VELVALOR.DataTerminal.TestStatusInfo.VELVALORDataReadError
                     MsgBox("Komunikace OK, ale nastala chyba ve spojení s daty VELVALOR." & Chr(13) + Chr(10) & "Verze WCF : " & lResponse.Version & Chr(13) + Chr(10) & "Adresář VELVALOR : " & lResponse.VELVALORDirectory & Chr(13) + Chr(10) & "Chyba VELVALOR : " & lResponse.VELVALORLicenceOwner)
                 Case Else
                     [Error].Show("Chyba komunikace" & Chr(13) + Chr(10) & "Chyba : " & lResponse.ErrorText)
