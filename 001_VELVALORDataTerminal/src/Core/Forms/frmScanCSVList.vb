@@ -213,6 +213,11 @@ Public Class frmScanCSVList
         End If
     End Sub
 
+    Private Sub ScrollToRow(ByVal Row As Integer)
+        ' Making the row's first cell current scrolls the grid until that row is in view.
+        DataGrid1.CurrentCell = New DataGridCell(Row, 0)
+    End Sub
+
     Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
         If DataLoadedCompleted = True Then
             ' This selects the whole row of the current cell, but only once a reload has finished.
