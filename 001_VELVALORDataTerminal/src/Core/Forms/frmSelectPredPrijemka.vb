@@ -35,7 +35,7 @@ Public Class frmSelectPredPrijemka
             Me.Refresh()
 
             ' The document ID is taken from the scanned text at the configured position.
-            Dim IDPrijemka As Long = Core.Strings.Strings.GetIDFromBarCodeStringLong(Code.Original, Current.AppSettings.PozicePrijemka)
+            Dim IDPrijemka As Long = Core.Strings.Strings.GetIDFromBarCodeStringLong(Code.Original, Current.AppSettings.PozicePredprijemka)
             Dim resp As GetPredPrijemkaResponse = Current.WebService.GetPredPrijemka(Current.AppSettings.WebServicePassword, IDPrijemka)
             Select Case resp.Status
                 Case StatusInfo.OK
