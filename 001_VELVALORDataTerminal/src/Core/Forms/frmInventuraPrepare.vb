@@ -79,7 +79,7 @@ Public Class frmInventuraPrepare
 
             If iColInventuraItem.Count = 0 Then
                 btnWarning.Visible = True
-                Sound.PlayWavTone(Sound.SoundType.Error)
+                Hardware.Sound.PlayWavTone(Hardware.Sound.SoundType.Error)
                 Exit Sub
             End If
 
