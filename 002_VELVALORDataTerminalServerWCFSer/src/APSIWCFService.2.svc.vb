@@ -342,4 +342,98 @@ Partial Public Class APSIWCFService
 
 
 
+
+    ''' <summary>
+    ''' Returns the address when it is a valid e-mail address, otherwise "".
+    ''' </summary>
+    Private Function VerifyEmail(Email As String) As String
+        Try
+            If Trim(Email).Length = 0 Then Return ""
+            Return New MailAddress(Trim(Email)).Address
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Stores the colour on the document header: PRIJ_HL by DOKLAD for a receipt, EXPED_HL by AI for
+    ''' an expedition. Any other document kind gives NotFound.
+    ''' </summary>
+    Public Function SetDokladBarva(WebServicePassword As String, TypDokladu As DokladyBarva, IDDoklad As Long, Barva As Enums.Barva) As SetDokladBarvaResponse Implements IAPSIWCFService.SetDokladBarva
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SetDokladBarva [WebServicePassword : ***] , [TypDokladu : " & TypDokladu.ToString & "] , [IDDoklad : " & IDDoklad & "] , [Barva : " & Barva.ToString & "]")
+
+        Dim cmd As New OleDbCommand
+        cmd.Connection = Connection
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then Return New SetDokladBarvaResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+            Select Case TypDokladu
+                Case DokladyBarva.Prijemka : cmd.CommandText = "UPDATE PRIJ_HL SET barva=? WHERE DOKLAD=?"
+                Case DokladyBarva.Expedice : cmd.CommandText = "UPDATE EXPED_HL SET barva=? WHERE AI=?"
+                Case Else : Return New SetDokladBarvaResponse(StatusInfo.NotFound, "NotFound")
+            End Select
+            cmd.Parameters.Add("@p1", OleDbType.Integer).Value = CInt(Barva)
+            cmd.Parameters.Add("@p2", OleDbType.Integer).Value = IDDoklad
+            cmd.ExecuteNonQuery()
+            Return New SetDokladBarvaResponse(StatusInfo.OK, "")
+        Catch ex As Exception
+            Debug.ErrorLogger("SetDokladBarva", ex.ToString)
+            Return New SetDokladBarvaResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Close(cmd)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Stores the colour on every line of the document: PRIJ_PL by DOKLAD, EXPED_PL by HL_AI.
+    ''' </summary>
+    Public Function SetDokladPolozkyBarva(WebServicePassword As String, TypDokladu As DokladyBarva, IDDoklad As Long, Barva As Enums.Barva) As SetDokladPolozkyBarvaResponse Implements IAPSIWCFService.SetDokladPolozkyBarva
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SetDokladPolozkyBarva [WebServicePassword : ***] , [TypDokladu : " & TypDokladu.ToString & "] , [IDDoklad : " & IDDoklad & "] , [Barva : " & Barva.ToString & "]")
+
+        Dim cmd As New OleDbCommand
+        cmd.Connection = Connection
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then Return New SetDokladPolozkyBarvaResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+            Select Case TypDokladu
+                Case DokladyBarva.Prijemka : cmd.CommandText = "UPDATE PRIJ_PL SET barva=? WHERE DOKLAD=?"
+                Case DokladyBarva.Expedice : cmd.CommandText = "UPDATE EXPED_PL SET barva=? WHERE HL_AI=?"
+                Case Else : Return New SetDokladPolozkyBarvaResponse(StatusInfo.NotFound, "NotFound")
+            End Select
+            cmd.Parameters.Add("@p1", OleDbType.Integer).Value = CInt(Barva)
+            cmd.Parameters.Add("@p2", OleDbType.Integer).Value = IDDoklad
+            cmd.ExecuteNonQuery()
+            Return New SetDokladPolozkyBarvaResponse(StatusInfo.OK, "")
+        Catch ex As Exception
+            Debug.ErrorLogger("SetDokladPolozkyBarva", ex.ToString)
+            Return New SetDokladPolozkyBarvaResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Close(cmd)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Stores the colour on one line by its ID (PRIJ_PL or EXPED_PL), as IDDB gave it to the terminal.
+    ''' </summary>
+    Public Function SetDokladPolozkaBarva(WebServicePassword As String, TypDokladu As DokladyBarva, IDPolozka As String, Barva As Enums.Barva) As SetDokladPolozkaBarvaResponse Implements IAPSIWCFService.SetDokladPolozkaBarva
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SetDokladPolozkaBarva [WebServicePassword : ***] , [TypDokladu : " & TypDokladu.ToString & "] , [IDPolozka : " & IDPolozka & "] , [Barva : " & Barva.ToString & "]")
+
+        Dim cmd As New OleDbCommand
+        cmd.Connection = Connection
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then Return New SetDokladPolozkaBarvaResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+            Select Case TypDokladu
+                Case DokladyBarva.Prijemka : cmd.CommandText = "UPDATE PRIJ_PL SET barva=? WHERE ID=?"
+                Case DokladyBarva.Expedice : cmd.CommandText = "UPDATE EXPED_PL SET barva=? WHERE ID=?"
+                Case Else : Return New SetDokladPolozkaBarvaResponse(StatusInfo.NotFound, "NotFound")
+            End Select
+            cmd.Parameters.Add("@p1", OleDbType.Integer).Value = CInt(Barva)
+            cmd.Parameters.Add("@p2", OleDbType.VarChar).Value = If(IDPolozka, "")
+            cmd.ExecuteNonQuery()
+            Return New SetDokladPolozkaBarvaResponse(StatusInfo.OK, "")
+        Catch ex As Exception
+            Debug.ErrorLogger("SetDokladPolozkaBarva", ex.ToString)
+            Return New SetDokladPolozkaBarvaResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Close(cmd)
+        End Try
+    End Function
 End Class

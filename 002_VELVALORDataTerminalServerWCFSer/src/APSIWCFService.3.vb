@@ -285,6 +285,45 @@ Partial Public Class APSIWCFService
     End Function
 
     ''' <summary>
+    ''' Writes one row into HISTORIE with the server's time. UpdateSkladRegal calls it after a
+    ''' shelf change.
+    ''' </summary>
+    Public Function AddHistoryRecord(WebServicePassword As String, Uzivatel As Integer, UzivetelJmeno As String, NazevPC As String, AkceText As String, DBTabulka As String, Popis As String, Sklad As Integer, JKPOV As String, Dodal As Integer) As AddHistoryRecordResponse Implements IAPSIWCFService.AddHistoryRecord
+        If iAppSettings.Debug Then
+            Debug.DebugLogger("Call AddHistoryRecord [WebServicePassword : ***] , [Uzivatel : " & Uzivatel & "] , [AkceText : " & AkceText & "] , [DBTabulka : " & DBTabulka & "] , [Popis : " & Popis & "] , [JKPOV : " & JKPOV & "] , [Dodal : " & Dodal & "]")
+        End If
+        Dim cm As New OleDbCommand
+        cm.Connection = Connection
+
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then
+                Return New AddHistoryRecordResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+            End If
+
+            cm.CommandText = "INSERT INTO HISTORIE (uzivatel, uziv_jmeno, nazev_pc, akce, db_tabulka, popis, sklad, jkpov, dodal, zapis) VALUES (?,?,?,?,?,?,?,?,?,?)"
+            cm.Parameters.Add("@p1", OleDbType.Integer).Value = Uzivatel
+            cm.Parameters.Add("@p2", OleDbType.Char).Value = Trim(UzivetelJmeno & "")
+            cm.Parameters.Add("@p3", OleDbType.Char).Value = Trim(NazevPC & "")
+            cm.Parameters.Add("@p4", OleDbType.Char).Value = Trim(AkceText & "")
+            cm.Parameters.Add("@p5", OleDbType.Char).Value = Trim(DBTabulka & "")
+            cm.Parameters.Add("@p6", OleDbType.Char).Value = Trim(Popis & "")
+            cm.Parameters.Add("@p7", OleDbType.Integer).Value = Sklad
+            cm.Parameters.Add("@p8", OleDbType.Char).Value = Trim(JKPOV & "")
+            cm.Parameters.Add("@p9", OleDbType.Integer).Value = Dodal
+            cm.Parameters.Add("@p10", OleDbType.DBTimeStamp).Value = Now
+
+            cm.ExecuteNonQuery()
+
+            Return New AddHistoryRecordResponse(StatusInfo.OK, "")
+        Catch ex As Exception
+            Debug.ErrorLogger("AddHistoryRecord", ex.ToString)
+            Return New AddHistoryRecordResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Close(cm)
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Failures are logged and returned as False instead of being thrown.
     ''' </summary>
     Private Function UpdateExpediceDopravaStav(IDExpedice As Long, Stav As Integer, DopravaText As String, IDNeoshipBalik As Integer) As Boolean
@@ -347,4 +386,38 @@ Partial Public Class APSIWCFService
         End Try
     End Function
 
+
+    ''' <summary>
+    ''' The user-defined barcode formats from BARCODETYPES in table order. An error or a rejected
+    ''' password gives an empty list, never Nothing, because the terminal reads its length.
+    ''' </summary>
+    Public Function GetBarCodeTypes(WebServicePassword As String) As GetBarCodeTypesResponse Implements IAPSIWCFService.GetBarCodeTypes
+        If iAppSettings.Debug Then
+            Debug.DebugLogger("Call GetBarCodeTypes [WebServicePassword : ***]")
+        End If
+        Dim cm As New OleDbCommand
+        cm.Connection = Connection
+
+        Dim rd As OleDbDataReader = Nothing
+
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then
+                Return New GetBarCodeTypesResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed", New List(Of BarCodeType))
+            End If
+
+            Dim oTypy As New List(Of BarCodeType)
+            cm.CommandText = "SELECT nazev, start_poz, delka FROM BARCODETYPES"
+            rd = cm.ExecuteReader
+            While rd.Read
+                oTypy.Add(New BarCodeType(Trim(rd!NAZEV & ""), Val(rd!START_POZ & ""), Val(rd!DELKA & "")))
+            End While
+
+            Return New GetBarCodeTypesResponse(StatusInfo.OK, "", oTypy)
+        Catch ex As Exception
+            Debug.ErrorLogger("GetBarCodeTypes", ex.ToString)
+            Return New GetBarCodeTypesResponse(StatusInfo.Error, ex.ToString, New List(Of BarCodeType))
+        Finally
+            Close(rd, cm)
+        End Try
+    End Function
 End Class

@@ -230,6 +230,45 @@ Partial Public Class APSIWCFService
         End Try
     End Function
 
+    ''' <summary>
+    ''' Maps a VELVALOR carrier number (DOPRAVY.DOPRAVA) to the NeoShip carrier whose name its
+    ''' DOPRAVY.NAZEV holds. DOPRAVY is read once into iNeoshipDopravy. An unknown number, a name
+    ''' with no NeoShip carrier in it, or a read error gives Ceska_Posta.
+    ''' </summary>
+    Private Function GetNeoshipDopravaID(ByVal VELVALORDopravaID As Integer) As Core.Enums.NeoshipDopravy
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetNeoshipDopravaID [VELVALORDopravaID : " & VELVALORDopravaID & "]")
+
+        If iNeoshipDopravy Is Nothing Then
+            Dim SQLCommand = New OleDbCommand
+            SQLCommand.Connection = Me.Connection
+            Dim SQLDataReader As OleDbDataReader = Nothing
+            Try
+                Dim Nazvy As New Dictionary(Of String, Core.Enums.NeoshipDopravy) From {{"GLS", Core.Enums.NeoshipDopravy.GLS}, {"SPS", Core.Enums.NeoshipDopravy.SPS},
+                    {"PACKETA", Core.Enums.NeoshipDopravy.Packeta}, {"ZÁSILKOVNA", Core.Enums.NeoshipDopravy.Packeta}, {"123", Core.Enums.NeoshipDopravy.Kurier123}, {"DPD", Core.Enums.NeoshipDopravy.DPD}}
+                Dim lDopravy As New List(Of NeoshipDoprava)
+
+                SQLCommand.CommandText = "SELECT doprava, nazev FROM DOPRAVY"
+                SQLDataReader = SQLCommand.ExecuteReader()
+                While SQLDataReader.Read
+                    Dim sNazev As String = Trim(SQLDataReader("nazev") & "").ToUpper
+                    Dim NeoshipDoprava = Nazvy.Where(Function(n) sNazev.Contains(n.Key)).Select(Function(n) n.Value).DefaultIfEmpty(Core.Enums.NeoshipDopravy.Ceska_Posta).First
+                    lDopravy.Add(New NeoshipDoprava(Val(SQLDataReader("doprava") & ""), NeoshipDoprava))
+                End While
+                iNeoshipDopravy = lDopravy
+            Catch ex As Exception
+                Debug.ErrorLogger("GetNeoshipDopravaID", ex.ToString)
+                Return Core.Enums.NeoshipDopravy.Ceska_Posta
+            Finally
+                Me.Close(SQLDataReader, SQLCommand)
+            End Try
+        End If
+
+        For Each oDoprava As NeoshipDoprava In iNeoshipDopravy
+            If oDoprava.VELVALORDopravaID = VELVALORDopravaID Then Return oDoprava.NeoshipDopravaID
+        Next
+        Return Core.Enums.NeoshipDopravy.Ceska_Posta
+    End Function
+
     Private Function GenerateBalikBarcode(ByVal IDExpedice As Long, ByVal IDPolozka As String) As GenerateBalikBarcodeResponse
         If iAppSettings.Debug = True Then Debug.DebugLogger("Call GenerateBalikBarcode [IDExpedice : " & IDExpedice & "] , [IDPolozka : " & IDPolozka & "]")
         Dim SQLCommand = New OleDbCommand

@@ -337,4 +337,85 @@ Partial Public Class APSIWCFService
 
     End Function
 
+
+    ''' <summary>
+    ''' Sets BOX of one order line. The terminal sends OBJED_PL_ID upper-cased, so the ID is compared
+    ''' upper-cased too. An empty BOX clears it.
+    ''' </summary>
+    Public Function UpdateObjednavkaPolozkaBox(WebServicePassword As String, IDPolozka As String, BOX As String) As UpdateObjednavkaPolozkaBoxResponse Implements IAPSIWCFService.UpdateObjednavkaPolozkaBox
+        If iAppSettings.Debug Then Debug.DebugLogger("Call UpdateObjednavkaPolozkaBox [WebServicePassword : ***] , [IDPolozka : " & IDPolozka & "] , [BOX : " & BOX & "]")
+
+        Dim cmd As New OleDbCommand
+        cmd.Connection = Connection
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then Return New UpdateObjednavkaPolozkaBoxResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+
+            cmd.CommandText = "UPDATE OBJED_PL SET BOX=? WHERE UPPER(ID)=?"
+            cmd.Parameters.Add("@p1", OleDbType.VarChar).Value = Trim(BOX & "")
+            cmd.Parameters.Add("@p2", OleDbType.VarChar).Value = Trim(IDPolozka & "").ToUpper
+            cmd.ExecuteNonQuery()
+            Return New UpdateObjednavkaPolozkaBoxResponse(StatusInfo.OK, "")
+        Catch ex As Exception
+            Debug.ErrorLogger("UpdateObjednavkaPolozkaBox", ex.ToString)
+            Return New UpdateObjednavkaPolozkaBoxResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Close(cmd)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The lines of order OBJED_HL.AI = IDDoklad as text, one line per order line: JKPOV, maker and
+    ''' quantity ordered. With OnlyGods, lines without a JKPOV (not goods) are left out. An order
+    ''' without such lines gives NotFound. The response has no ErrorText, so Text carries the error.
+    ''' </summary>
+    Public Function GetObjednavkaPolozkyText(WebServicePassword As String, IDDoklad As Long, OnlyGods As Boolean) As GetObjednavkaPolozkyTextResponse Implements IAPSIWCFService.GetObjednavkaPolozkyText
+        If iAppSettings.Debug Then Debug.DebugLogger("Call GetObjednavkaPolozkyText [WebServicePassword : ***] , [IDDoklad : " & IDDoklad & "] , [OnlyGods : " & OnlyGods.ToString & "]")
+
+        Dim cmd As New OleDbCommand
+        cmd.Connection = Connection
+        Dim dr As OleDbDataReader = Nothing
+        Try
+            If Not VerifyWebServicePassword(WebServicePassword) Then Return New GetObjednavkaPolozkyTextResponse(StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed")
+
+            cmd.CommandText = "SELECT OBJED_PL.JKPOV, VYROBCI.NAZEV_TCD AS VYROBCE, OBJED_PL.OBJEDNANO FROM OBJED_PL LEFT JOIN VYROBCI ON VYROBCI.CISLO_TCD = OBJED_PL.DODAL WHERE OBJED_PL.HL_AI=?" & IIf(OnlyGods, " AND OBJED_PL.JKPOV <> ''", "")
+            cmd.Parameters.Add("@p1", OleDbType.Integer).Value = IDDoklad
+            dr = cmd.ExecuteReader
+
+            Dim Radky As New List(Of String)
+            While dr.Read
+                Radky.Add(Trim(dr("JKPOV") & "") & "  " & Trim(dr("VYROBCE") & "") & "  " & CDec(Val(dr("OBJEDNANO") & "")) & " ks")
+            End While
+
+            If Radky.Count > 0 Then
+                Return New GetObjednavkaPolozkyTextResponse(StatusInfo.OK, String.Join(vbCrLf, Radky))
+            End If
+            Return New GetObjednavkaPolozkyTextResponse(StatusInfo.NotFound, "NotFound")
+        Catch ex As Exception
+            Debug.ErrorLogger("GetObjednavkaPolozkyText", ex.ToString)
+            Return New GetObjednavkaPolozkyTextResponse(StatusInfo.Error, ex.ToString)
+        Finally
+            Close(dr, cmd)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The number of lines of order OBJED_HL.AI = IDObjednavky, only goods lines (with a JKPOV)
+    ''' when OnlyGods. 0 when there are none or on error.
+    ''' </summary>
+    Private Function GetObjednavkaPocetPolozek(IDObjednavky As Long, OnlyGods As Boolean) As Decimal
+        If iAppSettings.Debug Then Debug.DebugLogger("Call GetObjednavkaPocetPolozek [IDObjednavky : " & IDObjednavky & "] , [OnlyGods : " & OnlyGods.ToString & "]")
+
+        Dim cmd As New OleDbCommand
+        cmd.Connection = Connection
+        Try
+            cmd.CommandText = "SELECT COUNT(HL_AI) AS POCET FROM OBJED_PL WHERE HL_AI=?" & IIf(OnlyGods, " AND JKPOV <> ''", "")
+            cmd.Parameters.Add("@p1", OleDbType.Integer).Value = IDObjednavky
+            Return CDec(Val(cmd.ExecuteScalar & ""))
+        Catch ex As Exception
+            Debug.ErrorLogger("GetObjednavkaPocetPolozek", ex.ToString)
+            Return 0
+        Finally
+            Close(cmd)
+        End Try
+    End Function
 End Class

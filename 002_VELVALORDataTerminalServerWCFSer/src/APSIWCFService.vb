@@ -192,6 +192,38 @@ Partial Public Class APSIWCFService
         End Try
     End Function
 
+    ''' <summary>
+    ''' Splits a street line such as "Hlavní 123/4a" into the street and the house number, the
+    ''' last word when it starts with a digit. A NULL street gives two empty strings.
+    ''' </summary>
+    Private Function ParseUliceData(Ulice As Object) As UliceData
+        Dim uData As UliceData
+        Dim sUlice As String = Trim(Ulice & "")
+        Dim oMatch = Text.RegularExpressions.Regex.Match(sUlice, "^(.+?)\s+(\d\S*)$")
+        If oMatch.Success Then
+            uData.Ulice = oMatch.Groups(1).Value
+            uData.CisloDomu = oMatch.Groups(2).Value
+        Else
+            uData.Ulice = sUlice
+            uData.CisloDomu = ""
+        End If
+        Return uData
+    End Function
+
+    ''' <summary>
+    ''' The NeoShip V1 id of a state given by its name or code, looked up in the states list
+    ''' iNeoshipStaty. "" when the list is not loaded or holds no such state.
+    ''' </summary>
+    Private Function GetNeoshipStateID_V1(Stat As String) As String
+        If iNeoshipStaty Is Nothing Then Return ""
+        For Each oStat As NeoShipState In iNeoshipStaty
+            For Each sNazev As String In {oStat.name, oStat.code, oStat.isoCode}
+                If String.Compare(Trim(sNazev & ""), Trim(Stat), True) = 0 Then Return oStat.id.ToString
+            Next
+        Next
+        Return ""
+    End Function
+
     Public Function GetProductsInfo2(WebServicePassword As String, Sklad As Integer, EAN As String) As GetProductInfoResponse Implements IAPSIWCFService.GetProductsInfo2
         If iAppSettings.Debug Then
             ' This logs the barcode as received, before ProcessEAN changes it.
