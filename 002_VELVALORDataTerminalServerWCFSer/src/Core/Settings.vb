@@ -8,7 +8,7 @@ Namespace Global.VELVALOR.DataTerminal.Server.Core.Settings
         Public Property WebServicePassword As String = ""
         Public Property VELVALORConnectionString As String = ""
         Public Property VELVALORDataFolder As String = ""
-        Public Property APSICSVExportFolder As String = My.Application.Info.DirectoryPath
+        Public Property APSICSVExportFolder As String = WCFService.My.Application.Info.DirectoryPath
         Public Property NeoShipDefaultStatZkratka As String = "CZ"
         Public Property ListenIPAdress As String = "127.0.0.1"
         Public Property ListenTCPPort As Integer = 8181
@@ -27,7 +27,7 @@ Namespace Global.VELVALOR.DataTerminal.Server.Core.Settings
         Public Shared Function LoadAppSettings() As AppSettings
             Dim oXmlDoc As New System.Xml.XmlDocument
             Try
-                Dim sSoubor As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "config.cfg")
+                Dim sSoubor As String = IO.Path.Combine(WCFService.My.Application.Info.DirectoryPath, "config.cfg")
                 If Not IO.File.Exists(sSoubor) Then Return New AppSettings
                 oXmlDoc.Load(sSoubor)
                 Dim oSettings As System.Xml.XmlNode = oXmlDoc.SelectSingleNode("VELVALOR.DataTerminal.Server").SelectSingleNode("Settings")
@@ -43,7 +43,7 @@ Namespace Global.VELVALOR.DataTerminal.Server.Core.Settings
                     .VELVALORConnectionString = Hodnota("VELVALORConnectionString", .VELVALORConnectionString)
                     .VELVALORDataFolder = Hodnota("VELVALORDataFolder", .VELVALORDataFolder)
                     ' A relative export folder is taken from the program's folder.
-                    .APSICSVExportFolder = IO.Path.Combine(My.Application.Info.DirectoryPath, Hodnota("APSICSVExportFolder", .APSICSVExportFolder))
+                    .APSICSVExportFolder = IO.Path.Combine(WCFService.My.Application.Info.DirectoryPath, Hodnota("APSICSVExportFolder", .APSICSVExportFolder))
                     .NeoShipDefaultStatZkratka = Hodnota("NeoShipDefaultStatZkratka", .NeoShipDefaultStatZkratka)
                     .ListenIPAdress = Hodnota("ListenIPAdress", .ListenIPAdress)
                     .ListenTCPPort = CInt(Hodnota("ListenTCPPort", .ListenTCPPort))
