@@ -60,9 +60,8 @@ Namespace Microsoft.Tools.ServiceModel
             Try
                 Dim msg As Message = Message.CreateMessage(binding.MessageVersion, info.Action, New CFBodyWriter(request))
                 Using reply As Message = channel.Request(msg)
-                    Dim reader As System.Xml.XmlDictionaryReader = reply.GetReaderAtBodyContents
-                    If reply.IsFault Then Throw New CFFaultException(reader.ReadOuterXml)
-                    Return CType(New XmlSerializer(GetType(TRESPONSE)).Deserialize(reader), TRESPONSE)
+                    If reply.IsFault Then Throw New CFFaultException(reply.GetReaderAtBodyContents.ReadOuterXml)
+                    Return CType(New XmlSerializer(GetType(TRESPONSE)).Deserialize(reply.GetReaderAtBodyContents), TRESPONSE)
                 End Using
             Finally
                 channel.Close()
