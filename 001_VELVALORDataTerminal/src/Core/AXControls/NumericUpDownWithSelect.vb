@@ -12,5 +12,14 @@ Public Class NumericUpDownWithSelect
     Public Sub SelectAll()
         [Select](0, Text.Length)
     End Sub
+
+    ''' <summary>
+    ''' Any change of the text counts as typed, so Value reads it. Mono misses the first key typed
+    ''' after Value was set to the number already shown, and Value then kept the old number.
+    ''' </summary>
+    Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+        UserEdit = True
+        MyBase.OnTextChanged(e)
+    End Sub
 End Class
 End Namespace
