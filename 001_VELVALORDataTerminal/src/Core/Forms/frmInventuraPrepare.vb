@@ -60,8 +60,8 @@ Public Class frmInventuraPrepare
             iColInventuraItem.Clear()
             iColProduktySady.Clear()
             If Odpoved.InventuraItems IsNot Nothing Then
-                ' A set comes once per part: its own code marks it as a set and each part is
-                ' counted under both of its codes.
+                ' A set comes once per part: its own code marks it as a set, and each code of a
+                ' part is a line of its own.
                 For Each Radek As VELVALOR.DataTerminal.InventuraItem In Odpoved.InventuraItems
                     If Trim(Radek.CarovyKod_Sada).Length = 0 Then
                         PridatPolozku(Radek.CarovyKod_Produkt, Radek, Core.InventuraItem.TypPolozky.Produkt)
@@ -69,10 +69,8 @@ Public Class frmInventuraPrepare
                         If Trim(Radek.CarovyKod_Produkt).Length > 0 AndAlso Not iColProduktySady.Contains(Radek.CarovyKod_Produkt) Then
                             iColProduktySady.Add(Radek.CarovyKod_Produkt, Radek.CarovyKod_Produkt)
                         End If
-                        Dim Polozka As Core.InventuraItem = PridatPolozku(Radek.CarovyKod_Sada, Radek, Core.InventuraItem.TypPolozky.Sada)
-                        If Polozka IsNot Nothing AndAlso Trim(Radek.CarovyKod_Sada_Prijem).Length > 0 AndAlso Not iColInventuraItem.Contains(Radek.CarovyKod_Sada_Prijem) Then
-                            iColInventuraItem.Add(Polozka, Radek.CarovyKod_Sada_Prijem)
-                        End If
+                        PridatPolozku(Radek.CarovyKod_Sada, Radek, Core.InventuraItem.TypPolozky.Sada)
+                        PridatPolozku(Radek.CarovyKod_Sada_Prijem, Radek, Core.InventuraItem.TypPolozky.Sada)
                     End If
                 Next
             End If
@@ -91,13 +89,11 @@ Public Class frmInventuraPrepare
         End Try
     End Sub
 
-    Private Function PridatPolozku(ByVal Kod As String, ByVal Radek As VELVALOR.DataTerminal.InventuraItem, _
-                                   ByVal Typ As Core.InventuraItem.TypPolozky) As Core.InventuraItem
-        If Trim(Kod).Length = 0 OrElse iColInventuraItem.Contains(Kod) Then Return Nothing
-        Dim Polozka As New Core.InventuraItem With {.ID = Radek.ID, .JKPOV = Radek.JKPOV, .Dodal = Radek.Dodal, .EAN = Kod, .Typ = Typ}
-        iColInventuraItem.Add(Polozka, Kod)
-        Return Polozka
-    End Function
+    Private Sub PridatPolozku(ByVal Kod As String, ByVal Radek As VELVALOR.DataTerminal.InventuraItem, _
+                              ByVal Typ As Core.InventuraItem.TypPolozky)
+        If Trim(Kod).Length = 0 OrElse iColInventuraItem.Contains(Kod) Then Exit Sub
+        iColInventuraItem.Add(New Core.InventuraItem With {.ID = Radek.ID, .JKPOV = Radek.JKPOV, .Dodal = Radek.Dodal, .EAN = Kod, .Typ = Typ}, Kod)
+    End Sub
 
     Private Sub btnZpet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZpet.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
