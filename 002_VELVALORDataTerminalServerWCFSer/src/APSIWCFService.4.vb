@@ -413,4 +413,217 @@ Partial Public Class APSIWCFService
 
 #End Region
 
+#Region "NeoShip"
+
+    ''' <summary>
+    ''' Sends the shipment's parcels to NeoShip as one package (receiver from the shipment header,
+    ''' sender from VARIAB), records the shipment id on the shipment and returns its PDF label. A
+    ''' failed log-in gives TokenError, a refused package Error with NeoShip's messages per field,
+    ''' and a label that cannot be fetched for the sent package PDFLabelError.
+    ''' </summary>
+    Public Function SendBalikDataToNeoShip(WebServicePassword As String, IDExpedice As Long, ZebraLabel As Boolean, GLS As Boolean, MnozstviRucne As Boolean) As SendBalikDataToNeoShipResponse Implements IAPSIWCFService.SendBalikDataToNeoShip
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call SendBalikDataToNeoShip [WebServicePassword : ***] , [IDExpedice : " & IDExpedice & "] , [ZebraLabel : " & ZebraLabel.ToString & "] , [GLS : " & GLS.ToString & "] , [MnozstviRucne : " & MnozstviRucne.ToString & "]")
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed", Nothing)
+
+            Dim Hlavicka As BalikyHlavicka = GetBalikyHlavicka(IDExpedice)
+            If Hlavicka.Status <> BalikyHlavickaStatus.OK Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.Error, Hlavicka.ErrorText, Nothing)
+
+            Dim ErrorText As String = ""
+            Dim Token As String = GetNeoshipToken(ErrorText)
+            If Token = "" Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.TokenError, ErrorText, Nothing)
+
+            Dim Doprava As BalikDoprava = GetBalikDoprava(Hlavicka.KDruh, Val(Hlavicka.KDoklad))
+            Dim Dopravce As Core.Enums.NeoshipDopravy = IIf(GLS, Core.Enums.NeoshipDopravy.GLS, Doprava.NeoshipDoprava)
+            Dim Odesilatel As Address_V2 = GetNeoshipSenderAddress_V2()
+
+            Dim Balik As New Package_V2
+            Balik.reference_number = GetNeoshipReferenceNumber(Hlavicka)
+            Balik.sender_name = Odesilatel.sender_name
+            Balik.sender_company = Odesilatel.sender_company
+            Balik.sender_street = Odesilatel.sender_street
+            Balik.sender_house_number = Odesilatel.sender_house_number
+            Balik.sender_city = Odesilatel.sender_city
+            Balik.sender_zip = Odesilatel.sender_zip
+            Balik.sender_state_code = Odesilatel.sender_state_code
+            Balik.sender_email = Odesilatel.sender_email
+            Balik.sender_phone = Odesilatel.sender_phone
+            Balik.receiver_name = Hlavicka.Firma
+            Balik.receiver_company = ""
+            Balik.receiver_street = Hlavicka.Ulice
+            Balik.receiver_house_number = Hlavicka.DumCislo
+            Balik.receiver_city = Hlavicka.Mesto
+            Balik.receiver_zip = Hlavicka.PSC
+            Balik.receiver_state_code = Hlavicka.KodZeme
+            Balik.receiver_email = Hlavicka.Email
+            Balik.receiver_phone = Hlavicka.Telefon
+            ' Cash on delivery and insurance are sent only when set; the COD reference is the
+            ' reference number when it is numeric.
+            If Hlavicka.DobirkaCastka > 0 Then
+                Balik.cod_price = Hlavicka.DobirkaCastka
+                Balik.cod_currency_code = Hlavicka.DobirkaMena
+                Dim CODReference As Integer
+                If Integer.TryParse(Balik.reference_number, CODReference) Then Balik.cod_reference = CODReference
+            End If
+            If Hlavicka.PojisteniCastka > 0 Then Balik.insurance = Hlavicka.PojisteniCastka
+            Balik.reverse = False
+            Balik.parcelshop = Doprava.ParcelShop
+            ' The parcel count is the one entered by hand at packing, or else the number of parcel rows.
+            Balik.count_of_packages = IIf(MnozstviRucne, Hlavicka.PocetBaliku, GetBalikPocetCelkem(IDExpedice))
+
+            Dim Odpoved As String = ""
+            Select Case NeoshipPost("package/" & CInt(Dopravce), Balik, Token, Odpoved)
+                Case 200, 201
+                Case 401
+                    iNeoshipToken = Nothing
+                    Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.TokenError, Odpoved, Nothing)
+                Case 400
+                    ' The messages of each field NeoShip refused, one line a field.
+                    Dim Chyby As Package_V2_Error_Response = JsonConvert.DeserializeObject(Of Package_V2_Error_Response)(Odpoved)
+                    Dim Text As String = String.Join(vbNewLine, From Pole In GetType(Package_V2_Error_Response).GetFields Where Pole.GetValue(Chyby) IsNot Nothing Select Pole.Name & " : " & String.Join(", ", CType(Pole.GetValue(Chyby), List(Of String))))
+                    Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.Error, IIf(Text = "", Odpoved, Text), Nothing)
+                Case Else
+                    Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.Error, Odpoved, Nothing)
+            End Select
+
+            ' Stav 1 marks the shipment as sent, with the carrier and NeoShip's package id.
+            Dim Odeslano As NeoshipV2_SendPackageOKData = JsonConvert.DeserializeObject(Of NeoshipV2_SendPackageOKData)(Odpoved)
+            If Not UpdateExpediceDopravaStav(IDExpedice, 1, Dopravce.ToString, Odeslano.id) Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.Error, "NeoShip package " & Odeslano.id & " not recorded on the expedition", Nothing)
+
+            Dim Stitek As GetNeoShipPDFLabelResponse = GetNeoShipPDFLabel_IDExpedice(WebServicePassword, IDExpedice, ZebraLabel, GLS, Token)
+            If Stitek.Status <> NeoShipStatusInfo.OK Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.PDFLabelError, Stitek.ErrorText, Nothing)
+
+            Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.OK, "", Stitek.File)
+
+        Catch ex As Exception
+            Debug.ErrorLogger("SendBalikDataToNeoShip", ex.ToString)
+            Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.Error, ex.ToString, Nothing)
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' The PDF label of the packages sent for the shipment, with its document's carrier (or GLS).
+    ''' </summary>
+    Public Function GetNeoShipPDFLabel_IDExpedice(WebServicePassword As String, IDExpedice As Long, ZebraLabel As Boolean, GLS As Boolean, Optional _Token As String = "") As GetNeoShipPDFLabelResponse Implements IAPSIWCFService.GetNeoShipPDFLabel_IDExpedice
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetNeoShipPDFLabel_IDExpedice [WebServicePassword : ***] , [IDExpedice : " & IDExpedice & "] , [ZebraLabel : " & ZebraLabel.ToString & "] , [GLS : " & GLS.ToString & "]")
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed", Nothing)
+
+            Dim Hlavicka As BalikyHlavicka = GetBalikyHlavicka(IDExpedice)
+            If Hlavicka.Status <> BalikyHlavickaStatus.OK Then Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.Error, Hlavicka.ErrorText, Nothing)
+
+            Dim Doprava As BalikDoprava = GetBalikDoprava(Hlavicka.KDruh, Val(Hlavicka.KDoklad))
+            Return GetNeoshipPDFLabel(GetNeoshipReferenceNumber(Hlavicka), IIf(GLS, Core.Enums.NeoshipDopravy.GLS, Doprava.NeoshipDoprava), ZebraLabel, _Token)
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetNeoShipPDFLabel_IDExpedice", ex.ToString)
+            Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.Error, ex.ToString, Nothing)
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' The PDF label of the packages sent under the variable symbol (order number or invoice VS).
+    ''' </summary>
+    Public Function GetNeoShipPDFLabel_VarSymbol(WebServicePassword As String, VarSymbol As String, ZebraLabel As Boolean, GLS As Boolean, Optional _Token As String = "") As GetNeoShipPDFLabelResponse Implements IAPSIWCFService.GetNeoShipPDFLabel_VarSymbol
+
+        If iAppSettings.Debug = True Then Debug.DebugLogger("Call GetNeoShipPDFLabel_VarSymbol [WebServicePassword : ***] , [VarSymbol : " & VarSymbol & "] , [ZebraLabel : " & ZebraLabel.ToString & "] , [GLS : " & GLS.ToString & "]")
+
+        Try
+
+            If Not (VerifyWebServicePassword(WebServicePassword)) Then Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed", Nothing)
+
+            Dim Doprava As BalikDoprava = GetBalikDoprava_ReferenceNumber(VarSymbol)
+            Return GetNeoshipPDFLabel(Trim(VarSymbol & ""), IIf(GLS, Core.Enums.NeoshipDopravy.GLS, Doprava.NeoshipDoprava), ZebraLabel, _Token)
+
+        Catch ex As Exception
+            Debug.ErrorLogger("GetNeoShipPDFLabel_VarSymbol", ex.ToString)
+            Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.Error, ex.ToString, Nothing)
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' The package's reference number: the variable symbol for an invoice, otherwise the document number.
+    ''' </summary>
+    Private Function GetNeoshipReferenceNumber(Hlavicka As BalikyHlavicka) As String
+        If Hlavicka.KDruh.ToUpper = "FAK" Then Return GetFakturaVariabSymbol(Val(Hlavicka.KDoklad))
+        Return Hlavicka.KDoklad
+    End Function
+
+    ''' <summary>
+    ''' Fetches the label of the packages with the reference number. The action names the carrier,
+    ''' print_type is "zebra" (a 4x6" label each) or "a4" (four on a sheet, from position 1).
+    ''' </summary>
+    Private Function GetNeoshipPDFLabel(ReferenceNumber As String, Dopravce As Core.Enums.NeoshipDopravy, ZebraLabel As Boolean, Token As String) As GetNeoShipPDFLabelResponse
+        Dim ErrorText As String = ""
+        If Token = "" Then Token = GetNeoshipToken(ErrorText)
+        If Token = "" Then Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.TokenError, ErrorText, Nothing)
+
+        Dim Pozadavek As New NeoshipV2_GetPDFRequest
+        Pozadavek.action = Dopravce.ToString.ToLower
+        Pozadavek.print_type = IIf(ZebraLabel, "zebra", "a4")
+        Pozadavek.sticker_position = 1
+        Pozadavek.reference_numbers.Add(ReferenceNumber)
+
+        Dim Odpoved As String = ""
+        Select Case NeoshipPost("package/sticker", Pozadavek, Token, Odpoved)
+            Case 200
+                Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.OK, "", JsonConvert.DeserializeObject(Of NeoshipV2_GetPDFOKData)(Odpoved).labels)
+            Case 401
+                iNeoshipToken = Nothing
+                Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.TokenError, Odpoved, Nothing)
+            Case Else
+                Return New GetNeoShipPDFLabelResponse(NeoShipStatusInfo.PDFLabelError, Odpoved, Nothing)
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' The cached NeoShip token, renewed by a log-in when there is none or it is older than 50
+    ''' minutes (NeoShip's tokens last an hour). Returns "" with ErrorText when the log-in fails.
+    ''' </summary>
+    Private Function GetNeoshipToken(ByRef ErrorText As String) As String
+        Try
+            If iNeoshipToken Is Nothing OrElse iNeoshipToken.Ziskano.AddMinutes(50) < Now Then
+                iNeoshipToken = Nothing
+                Dim Odpoved As String = ""
+                If NeoshipPost("login_check", New NeoshipV2_LoginData(iAppSettings.NeoShipUserName, iAppSettings.NeoShipPassword), "", Odpoved) <> 200 Then
+                    Dim Chyba As NeoshipV2_GetTokenErrorData = JsonConvert.DeserializeObject(Of NeoshipV2_GetTokenErrorData)(Odpoved)
+                    ErrorText = Chyba.code & " " & Chyba.message
+                    Return ""
+                End If
+                Dim Token As NeoshipV2_GetTokenOKData = JsonConvert.DeserializeObject(Of NeoshipV2_GetTokenOKData)(Odpoved)
+                iNeoshipToken = New NeoshipTokenData(Token.token, Token.refresh_token)
+            End If
+            Return iNeoshipToken.token
+        Catch ex As Exception
+            Debug.ErrorLogger("GetNeoshipToken", ex.ToString)
+            ErrorText = ex.Message
+            Return ""
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' POSTs Data as JSON to NeoShipURL/Cesta, with the Bearer token when one is given, and returns
+    ''' the HTTP status code with the answer's body in Odpoved.
+    ''' </summary>
+    Private Function NeoshipPost(Cesta As String, Data As Object, Token As String, ByRef Odpoved As String) As Integer
+        Using Klient As New Net.Http.HttpClient
+            If Token <> "" Then Klient.DefaultRequestHeaders.Authorization = New Net.Http.Headers.AuthenticationHeaderValue("Bearer", Token)
+            Dim Vysledek As Net.Http.HttpResponseMessage = Klient.PostAsync(iAppSettings.NeoShipURL.TrimEnd("/"c) & "/" & Cesta, New Net.Http.StringContent(JsonConvert.SerializeObject(Data), Text.Encoding.UTF8, "application/json")).Result
+            Odpoved = Vysledek.Content.ReadAsStringAsync.Result
+            If iAppSettings.Debug = True Then Debug.DebugLogger("NeoShip " & Cesta & " : " & CInt(Vysledek.StatusCode))
+            Return Vysledek.StatusCode
+        End Using
+    End Function
+
+#End Region
+
 End Class

@@ -2,6 +2,7 @@
 '   POST login_check {username, password}           -> {token, refresh_token} or 401 {code, message}
 '   POST package/{shipper_id} (Bearer token)         -> {id, reference_number} or 400 {field: [messages]}
 '   POST package/sticker (Bearer token)              -> {labels: base64 PDF} or 404 when no package has those reference_numbers
+'                                                       (action names the shipper whose packages are asked for, e.g. "gls")
 Public Class NeoShipServer
 
     Private ReadOnly iListener As New HttpListener
@@ -9,7 +10,7 @@ Public Class NeoShipServer
     Private ReadOnly iPassword As String
     Private ReadOnly iTokens As New Dictionary(Of String, DateTime)
     Private ReadOnly iBaliky As New List(Of JObject)
-    Private ReadOnly iDopravci As New Dictionary(Of Integer, String) From {{1, "GLS"}, {2, "SPS"}, {3, "Packeta"}, {4, "123Kurier"}, {5, "DPD"}}
+    Private ReadOnly iDopravci As New Dictionary(Of Integer, String) From {{1, "GLS"}, {2, "SPS"}, {3, "Packeta"}, {4, "Kurier123"}, {5, "DPD"}, {6, "Ceska_Posta"}}
 
     Public Sub New(Prefix As String, UserName As String, Password As String)
         iListener.Prefixes.Add(Prefix)
@@ -121,11 +122,16 @@ Public Class NeoShipServer
         Dim Cisla As List(Of String) = If(Pozadavek("reference_numbers"), New JArray).Select(Function(c) CStr(c)).ToList
         Dim Typ As String = Pozadavek.Value(Of String)("print_type") & ""
         Dim Pozice As Integer = If(Pozadavek.Value(Of Integer?)("sticker_position"), 1)
+        Dim Dopravce As String = Pozadavek.Value(Of String)("action") & ""
+        If Not iDopravci.Values.Contains(Dopravce, StringComparer.OrdinalIgnoreCase) Then
+            Status = 400
+            Return New With {.action = {"Unknown shipper " & Dopravce & "."}}
+        End If
         If Typ <> "zebra" AndAlso Typ <> "a4" OrElse Pozice < 1 OrElse Pozice > 4 Then
             Status = 400
             Return New With {.print_type = {"Expected zebra or a4 with sticker_position 1-4."}}
         End If
-        Dim Baliky = iBaliky.Where(Function(b) Cisla.Contains(b.Value(Of String)("reference_number"))).ToList
+        Dim Baliky = iBaliky.Where(Function(b) Cisla.Contains(b.Value(Of String)("reference_number")) AndAlso String.Equals(b.Value(Of String)("shipper"), Dopravce, StringComparison.OrdinalIgnoreCase)).ToList
         If Baliky.Count = 0 Then
             Status = 404
             Return Chyba("404", "Package not found.")
