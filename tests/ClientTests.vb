@@ -60,9 +60,9 @@ Public Class ClientTests
         Console.SetIn(New IO.StringReader("X12345Y" & vbLf & "8591234567890" & vbLf))
         Current.ZebraSettings = New Settings.ZebraSettings
         Current.BarCodeStartPosition = 2 : Current.BarCodeLength = 5
-        Dim Skener As New Hardware.Scanner, Kody As New List(Of Hardware.Scanner.BarCodeData), Vlakno = Threading.Thread.CurrentThread
+        Dim Skener As New Hardware.Scanner, Kody As New List(Of Hardware.Scanner.BarCodeData), Vlakna As New List(Of Threading.Thread)
         AddHandler Skener.BarCodeScanner, Sub(k)
-                                              Assert.Same(Vlakno, Threading.Thread.CurrentThread)
+                                              Vlakna.Add(Threading.Thread.CurrentThread)
                                               Kody.Add(k)
                                           End Sub
         Try
@@ -78,6 +78,7 @@ Public Class ClientTests
                 Assert.Equal(i, Kody.Count)
             Next
             Assert.Equal({"X12345Y", "12345", "8591234567890", "59123"}, {Kody(0).Original, Kody(0).Modified, Kody(1).Original, Kody(1).Modified})
+            Assert.All(Vlakna, Sub(v) Assert.Same(Threading.Thread.CurrentThread, v))
         Finally
             Current.BarCodeStartPosition = 0 : Current.BarCodeLength = 0
             Skener.Dispose()
