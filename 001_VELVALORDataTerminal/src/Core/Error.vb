@@ -8,7 +8,6 @@ Public Class [Error]
         Try
             Console.Error.WriteLine(Text)
             Dim frm As New Forms.UNI.frmShowError(Text)
-            AddHandler frm.Closed, Sub() frm.Dispose()
             frm.Show()
         Catch
         End Try
