@@ -213,6 +213,11 @@ Public Class frmScanCSVList
         End If
     End Sub
 
+    Private Sub ScrollToRow(ByVal Row As Integer)
+        ' Making the row's first cell current scrolls the grid until that row is in view.
+        DataGrid1.CurrentCell = New DataGridCell(Row, 0)
+    End Sub
+
     Private Sub DataGrid1_CurrentCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.CurrentCellChanged
         If DataLoadedCompleted = True Then
             ' This selects the whole row of the current cell, but only once a reload has finished.
@@ -374,9 +379,9 @@ Public Class frmScanCSVList
         If btnOdeslat.Enabled Then
             ' The server file name is the identifier plus ".txt". The body is the same text that
             ' Save writes.
-            Dim res As Net.WebServiceVELVALOR.WriteCSVDataResponse = Current.WebService.WriteCSVData(Current.AppSettings.WebServicePassword, iCustomerIdent & ".txt", GetCSVData())
+            Dim res As WriteCSVDataResponse = Current.WebService.WriteCSVData(Current.AppSettings.WebServicePassword, iCustomerIdent & ".txt", GetCSVData())
             Select Case res.Status
-                Case Net.WebServiceVELVALOR.StatusInfo.OK
+                Case StatusInfo.OK
                     Hardware.Sound.PlayWavTone(Hardware.Sound.SoundType.OK)
                     ShowTextDetail("Data úspěšně odeslány na VELVALOR server.", "Odesílání dat")
                     ' The form closes only on OK. On any other status it stays open, so the list
