@@ -1,4 +1,4 @@
-' Stand-in for System.Data.OleDb with the Visual FoxPro OLE DB provider behind it (a Windows DLL; Mono's own
+' Stands in for System.Data.OleDb and the Visual FoxPro OLE DB provider behind it (a Windows DLL; Mono's own
 ' OleDb is not implemented). Only the members the service calls; the SQL is handed on to SQLite through
 ' Mono.Data.Sqlite. The Data Source of the connection string names the SQLite file (a relative path is taken
 ' from the program's folder); a missing file is created from the embedded schema.sql and sample.sql.
@@ -103,10 +103,12 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Friend Class OleDbDataReader
+        Private ReadOnly iCommand As SqliteCommand
         Private ReadOnly iReader As SqliteDataReader
 
-        Friend Sub New(reader As SqliteDataReader)
-            iReader = reader
+        Friend Sub New(command As SqliteCommand)
+            iCommand = command
+            iReader = command.ExecuteReader()
         End Sub
 
         Public Function Read() As Boolean
@@ -121,6 +123,7 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             iReader.Close()
+            iCommand.Dispose()
         End Sub
     End Class
 
@@ -135,8 +138,8 @@ Namespace Global.System.Data.OleDb
         ''' the ? parameters bound in order.
         ''' </summary>
         Private Function Prepare() As SqliteCommand
-            If String.IsNullOrWhiteSpace(CommandText) Then Throw New InvalidOperationException("ExecuteReader: CommandText property has not been initialized")
-            If Connection Is Nothing Then Throw New InvalidOperationException("ExecuteReader: Connection property has not been initialized.")
+            If String.IsNullOrWhiteSpace(CommandText) Then Throw New InvalidOperationException("The command text has not been set.")
+            If Connection Is Nothing Then Throw New InvalidOperationException("The command has no open connection.")
             Dim sql As String = Regex.Replace(CommandText, "\bNVL\s*\(", "IFNULL(", RegexOptions.IgnoreCase)
             Dim top As Match = Regex.Match(sql, "^\s*SELECT\s+TOP\s+(\d+)\s", RegexOptions.IgnoreCase)
             If top.Success Then sql = "SELECT " & sql.Substring(top.Length) & " LIMIT " & top.Groups(1).Value
@@ -148,7 +151,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
-            Return New OleDbDataReader(Prepare().ExecuteReader())
+            Return New OleDbDataReader(Prepare())
         End Function
 
         Public Function ExecuteNonQuery() As Integer
