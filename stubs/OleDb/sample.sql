@@ -20,6 +20,13 @@ INSERT INTO EXPED_HL (AI, K_DOKLAD, K_DRUH, PARTNER, FIRMA, ULICE, DUMCISLO, MES
   PRIPR_TISK, PRIPR_STAV, BALIC_STAV, P_TELEFON, P_EMAIL, P_MENA, POJ_CENA, POJ_MENA) VALUES
   (1, 7001, 'FAK', 500, 'Stavebniny Horák', 'Nádražní', '15', 'Olomouc', '77900', 'Česká republika', 'CZ', 'Volat předem',
    1, 'ANO', 2, 1, '+420585000222', 'nakup@horak.cz', 'CZK', 2500, 'CZK');
+-- Expedition 2 is prepared and packed in one parcel, ready to be sent through NeoShip.
+INSERT INTO EXPED_HL (AI, K_DOKLAD, K_DRUH, PARTNER, FIRMA, ULICE, DUMCISLO, MESTO, PSC, ZEME, KOD_ZEME, DOPRAVA,
+  PRIPR_STAV, BALIC_STAV, BALIKU, P_TELEFON, P_EMAIL) VALUES
+  (2, 5002, 'OBJ', 600, 'Dílna Kovář', 'Polní', '3', 'Zlín', '76001', 'Česká republika', 'CZ', 2, 4, 4, 1, '+420577000333', 'dilna@kovar.cz');
+INSERT INTO EXPED_PL (ID, HL_AI, JKPOV, DODAL, NAZEV, MNOZSTVI, SKLAD) VALUES ('EPL3', 2, 'VRT-100', 10, 'Vrtačka 500 W', 1, 1);
+INSERT INTO EXPED_BL (ID, HL_AI, POR_BAL, KOD_BALENI, KG_BRUTTO, DELKA_CM, SIRKA_CM, VYSKA_CM, STOH, BARCODE)
+  VALUES ('EBL1', 2, 1, 'KRABICE-S', 2.4, 30, 20, 15, 1, 'EBL1');
 INSERT INTO EXPED_PL (ID, HL_AI, JKPOV, DODAL, NAZEV, NAZEV2, MNOZSTVI, SKLAD) VALUES
   ('EPL1', 1, 'VRT-100', 10, 'Vrtačka 500 W', 's příklepem', 1, 1), ('EPL2', 1, 'SRB-4X40', 20, 'Šrouby 4x40', 'balení 100 ks', 20, 1);
 INSERT INTO EXPED_KB VALUES ('KB1', 'KRABICE-S', 'Krabice malá', 'KBS', 0, 1, 0.3, 30, 20, 15),
