@@ -34,7 +34,13 @@ Public Class JobTests
                                          Dim Kroky As String = Nothing
                                          If Not Odpovedi.TryGetValue(f.Name, Kroky) Then Kroky = If(Metoda(f, "btnAno_Click") Is Nothing, "btnOK_Click", "btnAno_Click")
                                          ' Run outside Tick, so the screens these steps open are answered too.
-                                         f.BeginInvoke(New Action(Sub() Proved(f, Kroky)))
+                                         f.BeginInvoke(New Action(Sub()
+                                                                      Try
+                                                                          Proved(f, Kroky)
+                                                                      Catch ex As Exception
+                                                                          Console.Error.WriteLine(ex)
+                                                                      End Try
+                                                                  End Sub))
                                      Next
                                  End Sub
         Casovac.Start()
