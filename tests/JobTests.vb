@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports VELVALOR.DataTerminal
 Imports VELVALOR.DataTerminal.Core
 Imports VELVALOR.DataTerminal.Core.Forms
@@ -54,8 +53,8 @@ Public Class JobTests
         Assert.Equal("", Chyby.ToString)
     End Sub
 
-    Private Shared Function Metoda(f As Object, Jmeno As String) As MethodInfo
-        Return f.GetType.GetMethod(Jmeno, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+    Private Shared Function Metoda(f As Object, Jmeno As String) As Reflection.MethodInfo
+        Return f.GetType.GetMethod(Jmeno, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
     End Function
 
     ''' <summary>
