@@ -59,17 +59,17 @@ Public Class JobTests
 
     ''' <summary>
     ''' Steps split by "|": "=n" types n into the quantity field, "x_Click" presses that button or
-    ''' key handler, the text of a button taps it, anything else is a scanned code.
+    ''' key handler (a message box, having none, is closed), the text of a button in pnlButtons taps
+    ''' it, anything else is a scanned code.
     ''' </summary>
     Private Shared Sub Proved(f As Windows.Forms.Form, Kroky As String)
         For Each k In Kroky.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
-            Dim Tlacitko = f.Controls.Find("pnlButtons", True).SelectMany(Function(p) p.Controls.OfType(Of Windows.Forms.Button)).FirstOrDefault(Function(b) b.Text = k)
             If k.StartsWith("=") Then
                 CType(f.Controls.Find("nmInteger", True)(0), Windows.Forms.NumericUpDown).Value = CDec(k.Substring(1))
-            ElseIf Tlacitko IsNot Nothing Then
-                Tlacitko.PerformClick()
-            ElseIf k.EndsWith("_Click") Then
-                Metoda(f, k).Invoke(f, {f, EventArgs.Empty})
+            ElseIf k.Contains("_Click") Then
+                If Metoda(f, k) Is Nothing Then f.Close() Else Metoda(f, k).Invoke(f, {f, EventArgs.Empty})
+            ElseIf Metoda(f, "Barcode_BarCodeScanner") Is Nothing Then
+                f.Controls.Find("pnlButtons", True)(0).Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = k).PerformClick()
             Else
                 Metoda(f, "Barcode_BarCodeScanner").Invoke(f, {New Hardware.Scanner.BarCodeData(k)})
             End If
@@ -166,6 +166,19 @@ Public Class JobTests
         Spust(New frmSelectPredPrijemka, "PRE40011")
         Assert.Equal("PDL1:50:0:1 PDL2:5:0:1", Sql("SELECT group_concat(ID||':'||DODANO||':'||POSKOZENO||':'||KONTROLA_R, ' ') FROM PREDP_PL"))
         Assert.Equal(5, Soubor("PREDP_4001.txt").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length)
+    End Sub
+
+    ' Settings: the connection test answers (its message box is closed), the symbologies and the
+    ' settings are saved, and the menu takes them up again.
+    <Fact>
+    Public Sub Nastaveni_TestKomunikaceSymbologieAUlozeni()
+        Current.ZebraSettings = New Settings.ZebraSettings With {.EAN8 = True}
+        Odpovedi("frmSymbologySet") = "btnUlozit_Click"
+        Odpovedi("frmSettings") = "btnTest_Click|btnConfigSymbology_Click_1|btnSave_Click"
+        Proved(Hlavni, "btnNastaveni_Click")
+        Assert.Contains("EAN8_Enable=""True""", IO.File.ReadAllText(IO.Path.Combine(Slozka, "zebra.cfg")))
+        Assert.Contains("TerminalName=""TERM""", IO.File.ReadAllText(IO.Path.Combine(Slozka, "config.cfg")))
+        Assert.True(Current.ZebraSettings.EAN8)
     End Sub
 
     ' Ctrl+0: the formats from GetBarCodeTypes; the one picked cuts the codes the screens read.
