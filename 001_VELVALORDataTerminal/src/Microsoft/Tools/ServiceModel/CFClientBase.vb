@@ -51,12 +51,7 @@ Namespace Microsoft.Tools.ServiceModel
         Protected Function Invoke(Of TREQUEST, TRESPONSE)(ByVal info As CFInvokeInfo, ByVal request As TREQUEST) As TRESPONSE
             SyncLock Parameters
                 If factory Is Nothing Then
-                    ' Each call on a new connection: Mono's client may send on a kept-alive one that the
-                    ' server has already closed, and that call then waits until it times out.
-                    Dim b As New CustomBinding(binding)
-                    Dim http = b.Elements.Find(Of HttpTransportBindingElement)()
-                    If http IsNot Nothing Then http.KeepAliveEnabled = False
-                    factory = b.BuildChannelFactory(Of IRequestChannel)(Parameters)
+                    factory = binding.BuildChannelFactory(Of IRequestChannel)(Parameters)
                     factory.Open()
                 End If
             End SyncLock
