@@ -55,9 +55,13 @@ Namespace Microsoft.Tools.ServiceModel
                     factory.Open()
                 End If
             End SyncLock
+            ' Mono's HTTP transport continues its own work on the caller's SynchronizationContext;
+            ' on the UI thread, which waits here for the reply, that work would never run.
+            Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+            Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
             Dim channel As IRequestChannel = factory.CreateChannel(remoteAddress)
-            channel.Open()
             Try
+                channel.Open()
                 Dim msg As Message = Message.CreateMessage(binding.MessageVersion, info.Action, New CFBodyWriter(request))
                 Using reply As Message = channel.Request(msg)
                     If reply.IsFault Then Throw New CFFaultException(reply.GetReaderAtBodyContents.ReadOuterXml)
@@ -65,6 +69,7 @@ Namespace Microsoft.Tools.ServiceModel
                 End Using
             Finally
                 channel.Close()
+                Threading.SynchronizationContext.SetSynchronizationContext(context)
             End Try
         End Function
 
