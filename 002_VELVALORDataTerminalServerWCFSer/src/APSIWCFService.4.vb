@@ -532,7 +532,7 @@ Partial Public Class APSIWCFService
             Dim Odeslano As NeoshipV2_SendPackageOKData = JsonConvert.DeserializeObject(Of NeoshipV2_SendPackageOKData)(Odpoved)
             If Not UpdateExpediceDopravaStav(IDExpedice, 1, Dopravce.ToString, Odeslano.id) Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.Error, "NeoShip package " & Odeslano.id & " not recorded on the expedition", Nothing)
 
-            Dim Stitek As GetNeoShipPDFLabelResponse = GetNeoShipPDFLabel_IDExpedice(WebServicePassword, IDExpedice, ZebraLabel, GLS, Token)
+            Dim Stitek As GetNeoShipPDFLabelResponse = GetNeoshipPDFLabel(Balik.reference_number, Dopravce, ZebraLabel, Token)
             If Stitek.Status <> NeoShipStatusInfo.OK Then Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.PDFLabelError, Stitek.ErrorText, Nothing)
 
             Return New SendBalikDataToNeoShipResponse(NeoShipStatusInfo.OK, "", Stitek.File)
