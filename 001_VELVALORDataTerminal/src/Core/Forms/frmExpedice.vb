@@ -55,7 +55,12 @@ Public Class frmExpedice
         Me.AxInfoPanel2.Caption = "Uživatel : " & Current.AppSettings.UserName
 
         'Načtení dat
-        Me.Nacist()
+        Try
+            Me.Nacist()
+        Catch
+            RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+            Throw
+        End Try
 
 
         'Nastavení autoskenu.- za začátek
@@ -583,6 +588,7 @@ Vyhodnoceni:
                 Me.ZmenaStavu(frm.Expedovano, True)
             End If
             frm.Dispose()
+            Me.TopMost = True
         Catch ex As Exception
             [Error].Show(ex.ToString)
         Finally
@@ -649,6 +655,7 @@ Vyhodnoceni:
                 Dim frm As New frmExpediceSada(Me.iExpediceItemsForExpedition(Me.iAktualIndex).Sady, Me.iExpediceItemsForExpedition(Me.iAktualIndex).Objednano, Me.iExpediceItemsForExpedition(Me.iAktualIndex).JKPOV)
                 frm.ShowDialog()
                 frm.Dispose()
+                Me.TopMost = True
             End If
         Catch ex As Exception
             [Error].Show(ex.ToString)
