@@ -58,7 +58,8 @@ Public Class frmExpediceSada
                     dt.Rows.Add(row)
                 Next
             Next i
-        Catch
+        Catch ex As Exception
+            [Error].Show(ex.ToString)
         Finally
             ' Set in Finally so that row selection on cell change starts working even when loading
             ' throws part way.
