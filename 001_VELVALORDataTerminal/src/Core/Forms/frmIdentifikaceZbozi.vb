@@ -160,6 +160,9 @@ Public Class frmIdentifikaceZbozi
             ' Zobrazeni
             btnObjednavky.Visible = False
             btnObjednavky.Enabled = False
+            btnJKPOV.Size = New Size(316, 20)
+            btnSada.Visible = False
+            btnSada.Enabled = False
 
             lblPocet.Visible = False
             btnLeft.Enabled = False
@@ -379,6 +382,7 @@ Public Class frmIdentifikaceZbozi
 
     Private Sub btnStav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStav.Click
         Try
+            If iData Is Nothing Then Return
             Dim Text As String = "Stav : " & iData(iAktualIndex).Stav & vbNewLine
             Text += "Rezervace : " & iData(iAktualIndex).Rezervace & vbNewLine
             Text += "Dispozice : " & iData(iAktualIndex).Dispozice
@@ -394,22 +398,28 @@ Public Class frmIdentifikaceZbozi
         ' place.
         RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Me.Barcode_BarCodeScanner
 
-        Dim Response As GetObjednavkyResponse = _
-                    Current.WebService.GetIdentifikaceZboziObjednavky( _
-                    Current.AppSettings.WebServicePassword, _
-                    iData(iAktualIndex).JKPOV, _
-                    iData(iAktualIndex).Dodal)
+        Try
+            Dim Response As GetObjednavkyResponse = _
+                        Current.WebService.GetIdentifikaceZboziObjednavky( _
+                        Current.AppSettings.WebServicePassword, _
+                        iData(iAktualIndex).JKPOV, _
+                        iData(iAktualIndex).Dodal)
 
-        ' The orders form opens only for an OK status with at least one order. Otherwise nothing
-        ' is shown.
-        If Response.Status = StatusInfo.OK AndAlso Response.Objednavky.Length > 0 Then
-            TopMost = False
-            Dim FRM As New frmObjednavky(iData(iAktualIndex).JKPOV, _
-                                         iData(iAktualIndex).Vyrobce, 1D, Response.Objednavky)
-            FRM.ShowDialog()
+            ' The orders form opens only for an OK status with at least one order. Otherwise nothing
+            ' is shown.
+            If Response.Status = StatusInfo.OK AndAlso Response.Objednavky.Length > 0 Then
+                TopMost = False
+                Dim FRM As New frmObjednavky(iData(iAktualIndex).JKPOV, _
+                                             iData(iAktualIndex).Vyrobce, 1D, Response.Objednavky)
+                FRM.ShowDialog()
+                FRM.Dispose()
+                TopMost = True
+
+            End If
+        Catch ex As Exception
             TopMost = True
-
-        End If
+            [Error].Show(ex.ToString)
+        End Try
 
         AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Me.Barcode_BarCodeScanner
     End Sub
