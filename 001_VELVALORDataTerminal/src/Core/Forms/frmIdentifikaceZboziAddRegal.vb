@@ -99,31 +99,35 @@ Public Class frmIdentifikaceZboziAddRegal
             Exit Sub
         End If
 
-        ' Both the new and the original location are trimmed, so surrounding spaces never reach
-        ' the service.
-        Dim iUpdateSkladRegalResponse As UpdateSkladRegalResponse = Current.WebService.UpdateSkladRegal(Current.AppSettings.WebServicePassword, _
-                                                                                                         Current.AppSettings.UserID, _
-                                                                                                         Current.AppSettings.UserName, _
-                                                                                                         Current.AppSettings.TerminalName, _
-                                                                                                         iJKPOV, _
-                                                                                                         iDodava, _
-                                                                                                         Current.AppSettings.Sklad, _
-                                                                                                         Trim(txtRegal.Text), _
-                                                                                                         Trim(iPuvodniRegal))
+        Try
+            ' Both the new and the original location are trimmed, so surrounding spaces never reach
+            ' the service.
+            Dim iUpdateSkladRegalResponse As UpdateSkladRegalResponse = Current.WebService.UpdateSkladRegal(Current.AppSettings.WebServicePassword, _
+                                                                                                             Current.AppSettings.UserID, _
+                                                                                                             Current.AppSettings.UserName, _
+                                                                                                             Current.AppSettings.TerminalName, _
+                                                                                                             iJKPOV, _
+                                                                                                             iDodava, _
+                                                                                                             Current.AppSettings.Sklad, _
+                                                                                                             Trim(txtRegal.Text), _
+                                                                                                             Trim(iPuvodniRegal))
 
 
-        ' On failure the form stays open with the typed value, so the worker can correct it and
-        ' retry.
-        If iUpdateSkladRegalResponse.Status <> StatusInfo.OK Then
-            Hardware.Sound.PlayWavTone(Hardware.Sound.SoundType.Error)
-            [Error].Show("Nastala chyba při updatu regálu" & vbCrLf & iUpdateSkladRegalResponse.ErrorText)
-            Exit Sub
-        Else
-            iRegal = Trim(txtRegal.Text)
-        End If
+            ' On failure the form stays open with the typed value, so the worker can correct it and
+            ' retry.
+            If iUpdateSkladRegalResponse.Status <> StatusInfo.OK Then
+                Hardware.Sound.PlayWavTone(Hardware.Sound.SoundType.Error)
+                [Error].Show("Nastala chyba při updatu regálu" & vbCrLf & iUpdateSkladRegalResponse.ErrorText)
+                Exit Sub
+            Else
+                iRegal = Trim(txtRegal.Text)
+            End If
 
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.Close()
+        Catch ex As Exception
+            [Error].Show(ex.ToString)
+        End Try
     End Sub
 
 
