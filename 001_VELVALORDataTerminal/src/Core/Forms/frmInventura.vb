@@ -166,6 +166,8 @@ Public Class frmInventura
             Vratit = False
         End If
 
+        frmOtazka.Dispose()
+
         Me.TopMost = True
 
         If Vratit = True Then
