@@ -143,6 +143,7 @@ Public Class frmObjednavky
                 Me.iObjednavky(Me.iAktualIndex).Pripraveno -= Me.iObjednavky(Me.iAktualIndex).PripravenoSession
                 Me.iMnozstviPripraveno -= Me.iObjednavky(Me.iAktualIndex).PripravenoSession
                 Me.iObjednavky(Me.iAktualIndex).PripravenoSession = 0
+                Me.btnPripraveno.Text = Me.iObjednavky(Me.iAktualIndex).Pripraveno
             End If
             '----------------------------------------------------------------
         End If
@@ -215,6 +216,7 @@ Public Class frmObjednavky
         ' take back this session's amounts without touching what was prepared earlier.
         Me.iObjednavky(Me.iAktualIndex).PripravenoSession += _Pocet ' Pouze EXPED BOX (session)
         Me.iMnozstviPripraveno += _Pocet 'Do celkového množství
+        Me.btnPripraveno.Text = Me.iObjednavky(Me.iAktualIndex).Pripraveno
 
 
         ' The box text is empty here when the operator chose to continue without a scanned box.
