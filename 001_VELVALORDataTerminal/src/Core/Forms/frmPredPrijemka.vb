@@ -41,7 +41,12 @@ Public Class frmPredPrijemka
         btnWarning.Visible = False
         btnWarning.SetButtonStyle(AXControls.ButtonOwn.Style.Center)
         Me.AxInfoPanel2.Caption = "Uživatel : " & Current.AppSettings.UserName
-        Nacist()
+        Try
+            Nacist()
+        Catch
+            RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+            Throw
+        End Try
         Current.BarCodeScanner.ScannerActivate = True
     End Sub
 
@@ -516,6 +521,7 @@ Vyhodnoceni:
                     ZmenaStavu(frMnozstvi.Dodano, True, frMnozstvi.TypPolozky)
             End Select
             frMnozstvi.Dispose()
+            Me.TopMost = True
         Catch exc As Exception
             [Error].Show(exc.ToString)
         Finally
@@ -576,6 +582,7 @@ Vyhodnoceni:
                 Dim frmExpediceSada As New frmExpediceSada(iPredPrijemkaItemsForCheck(iAktualIndex).Sady, iPredPrijemkaItemsForCheck(iAktualIndex).Ocekavano, iPredPrijemkaItemsForCheck(iAktualIndex).JKPOV)
                 frmExpediceSada.ShowDialog()
                 frmExpediceSada.Dispose()
+                Me.TopMost = True
             Else
                 Return
             End If
