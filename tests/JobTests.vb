@@ -158,6 +158,19 @@ Public Class JobTests
         Assert.StartsWith("PPL2;KLADIVO-1;10;9;;PRODUKT;A-02-5;1;", Radky(4))
     End Sub
 
+    ' Receipt with orders switched on, none of them open: the load says so, the booking goes on to the end.
+    <Fact>
+    Public Sub Prijemka_ObjednavkyZapnuteBezOtevrenych()
+        Server.Sluzba.GetTestData(Heslo) ' the service makes its database on first use
+        Sql("UPDATE OBJED_PL SET UC_DOKLAD=1")
+        Current.AppSettings = New Settings.AppSettings("127.0.0.1", Server.Adresa.Port, Heslo, "Jan Novák", 1, 1, False, False, True, ";", 4, 1, 4, 4, "TERM", True, True)
+        Odpovedi("frmPrijemkaMnozstvi") = "=9|btnOK_Click"
+        Spust(New frmPrijemka(3001), "8590000000017|8590000000017|8590000000017|8590000000031|btnRucniZadani_Click")
+        Assert.Equal("32768", Sql("SELECT BARVA FROM PRIJ_HL"))
+        Assert.Equal("Chyba při načítání dat objednávek k příjemce." & vbNewLine & "NotFound", Chyby.ToString.TrimEnd)
+        Chyby.GetStringBuilder.Clear()
+    End Sub
+
     ' Pre-receipt from its barcode (cut at PozicePredprijemka): cleared, a set part scanned, the rest
     ' typed, booked per line and written as a CSV file.
     <Fact>

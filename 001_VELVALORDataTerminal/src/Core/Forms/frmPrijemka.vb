@@ -87,7 +87,12 @@ Namespace Core.Forms
             'Info o uživateli
             AxInfoPanel2.Caption = "Uživatel : " + Current.AppSettings.UserName
 
-            Nacist()
+            Try
+                Nacist()
+            Catch
+                RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+                Throw
+            End Try
             ' Scanning starts only after loading.
             Current.BarCodeScanner.ScannerActivate = True
         End Sub
@@ -457,7 +462,9 @@ Namespace Core.Forms
 
                 ' A single Yes suppresses the question for the rest of this form; No cancels the
                 ' scan or manual entry.
-                If YesNoForm.ShowDialog = Windows.Forms.DialogResult.Yes Then
+                Dim YesNoResult As DialogResult = YesNoForm.ShowDialog
+                YesNoForm.Dispose()
+                If YesNoResult = Windows.Forms.DialogResult.Yes Then
                     iPokracovatBezPozice = True
                     Return True
                 Else
@@ -844,14 +851,17 @@ NalezenSPracovat:
 
                 ' The dialog gets the remaining quantity of the current filtered item.
                 Dim frmX As New frmPrijemkaMnozstvi(btnJKPOV.Text, btnVyrobce.Text, iPrijemkaItemsForCheck(iAktualIndex).Dodano - iPrijemkaItemsForCheck(iAktualIndex).Prijmuto)
-                Dim frmXResult As DialogResult = frmX.ShowDialog()
+                Try
+                    Dim frmXResult As DialogResult = frmX.ShowDialog()
 
-                ' Any answer but OK leaves all quantities unchanged.
-                If frmXResult = Windows.Forms.DialogResult.OK Then
-                    ZmenaStavu(CDec(frmX.Prijato), True)
-                End If
-
-                frmX.Dispose()
+                    ' Any answer but OK leaves all quantities unchanged.
+                    If frmXResult = Windows.Forms.DialogResult.OK Then
+                        ZmenaStavu(CDec(frmX.Prijato), True)
+                    End If
+                Finally
+                    frmX.Dispose()
+                    Me.TopMost = True
+                End Try
             Catch ex As Exception
                 [Error].Show(ex.ToString)
             Finally
@@ -873,7 +883,7 @@ NalezenSPracovat:
 
 
             'Zakázka
-            If Current.AppSettings.PrijemkaObjednavky = True Then
+            If Current.AppSettings.PrijemkaObjednavky = True AndAlso iPrijemkaObjednavky IsNot Nothing Then
 
                 ' Reset for each booking.
                 Dim Orders() As Objednavka = Nothing
@@ -1032,6 +1042,7 @@ NalezenSPracovat:
                     Dim frm As New Forms.frmExpediceSada(iPrijemkaItemsForCheck(iAktualIndex).Sady, Convert.ToInt32(iPrijemkaItemsForCheck(iAktualIndex).Dodano), iPrijemkaItemsForCheck(iAktualIndex).JKPOV)
                     frm.ShowDialog()
                     frm.Dispose()
+                    Me.TopMost = True
                 End If
             Catch ex As Exception
                 [Error].Show(ex.ToString)
