@@ -62,6 +62,8 @@ Public Class frmScanUserID
             End Select
         Catch ex As Exception
             [Error].Show(ex.ToString)
+            btnWarning.Visible = True
+            Current.BarCodeScanner.ScannerActivate = True
         End Try
     End Sub
 
