@@ -148,41 +148,45 @@ Public Class frmSelectExpedice
 
         ' Get the list
         Dim ExpeditionID As Long = -1
-        Dim Result As GetExpeditionsListResponse = Current.WebService.GetExpeditonsList(Current.AppSettings.WebServicePassword)
-        Select Case Result.Status
-            Case StatusInfo.OK
-                Hardware.Sound.PlaySystemTone(Sound.SystemSoundType.Success)
-                ' TopMost is cleared so the modal dialog can show above this form, and restored
-                ' after it closes.
-                Me.TopMost = False
-                Dim FrmManual As New Core.Forms.frmSelectExpediceManually(Result.Expeditions)
-                If FrmManual.ShowDialog = Windows.Forms.DialogResult.OK Then
-                    ExpeditionID = FrmManual.Expedition.IDDoklad
-                End If
-                FrmManual.Dispose()
-                Me.TopMost = True
-            Case Else
-                Me.btnWarning.Text = "!!! Žádná připravená expedice  !!!"
-                Me.btnWarning.Visible = True
-                Hardware.Sound.PlayWavTone(Sound.SoundType.Error)
-        End Select
+        Try
+            Dim Result As GetExpeditionsListResponse = Current.WebService.GetExpeditonsList(Current.AppSettings.WebServicePassword)
+            Select Case Result.Status
+                Case StatusInfo.OK
+                    Hardware.Sound.PlaySystemTone(Sound.SystemSoundType.Success)
+                    ' TopMost is cleared so the modal dialog can show above this form, and restored
+                    ' after it closes.
+                    Me.TopMost = False
+                    Dim FrmManual As New Core.Forms.frmSelectExpediceManually(Result.Expeditions)
+                    If FrmManual.ShowDialog = Windows.Forms.DialogResult.OK Then
+                        ExpeditionID = FrmManual.Expedition.IDDoklad
+                    End If
+                    FrmManual.Dispose()
+                    Me.TopMost = True
+                Case Else
+                    Me.btnWarning.Text = "!!! Žádná připravená expedice  !!!"
+                    Me.btnWarning.Visible = True
+                    Hardware.Sound.PlayWavTone(Sound.SoundType.Error)
+            End Select
 
-        ' Run expedice
-        If ExpeditionID > -1 Then
-            RunExpedice(ExpeditionID)
-        End If
+            ' Run expedice
+            If ExpeditionID > -1 Then
+                RunExpedice(ExpeditionID)
+            End If
+        Catch ex As Exception
+            Core.Error.Show(ex.ToString)
+        Finally
+            ' Turn on
+            Current.BarCodeScanner.ScannerActivate = True
 
-        ' Turn on
-        Current.BarCodeScanner.ScannerActivate = True
-
-        Application.DoEvents()
-        Me.KeyPreview = True
+            Application.DoEvents()
+            Me.KeyPreview = True
+        End Try
 
     End Sub
 
     ''' <summary>
     ''' The listener is removed while the shipment screen is open so that scans made there do not
-    ''' also reach this form. It is added back only after that dialog returns.
+    ''' also reach this form. It is added back after that dialog returns, or when it fails to open.
     ''' </summary>
     Private Sub RunExpedice(ByVal OrderID As Long)
 
@@ -190,12 +194,16 @@ Public Class frmSelectExpedice
         RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
         Hardware.Sound.PlayWavTone(Sound.SoundType.OK)
         Me.TopMost = False
-        Dim FrmExpedition As New frmExpedice(OrderID)
-        FrmExpedition.ShowDialog()
-        Me.TopMost = True
+        Try
+            Dim FrmExpedition As New frmExpedice(OrderID)
+            FrmExpedition.ShowDialog()
+            FrmExpedition.Dispose()
+        Finally
+            Me.TopMost = True
 
-        ' Add the barcode listener back
-        AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+            ' Add the barcode listener back
+            AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+        End Try
 
         ' Enabled scanner
         Current.BarCodeScanner.ScannerActivate = True
