@@ -111,10 +111,14 @@ Public Class frmSelectPredPrijemka
         ' Drop TopMost so the modal dialog can show above this form. It is restored after the
         ' dialog closes.
         TopMost = False
-        Dim frmPred As New frmPredPrijemka(IDPrijemka)
-        frmPred.ShowDialog()
-        TopMost = True
-        AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+        Try
+            Dim frmPred As New frmPredPrijemka(IDPrijemka)
+            frmPred.ShowDialog()
+            frmPred.Dispose()
+        Finally
+            TopMost = True
+            AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+        End Try
         Current.BarCodeScanner.ScannerActivate = True
 
     End Sub
