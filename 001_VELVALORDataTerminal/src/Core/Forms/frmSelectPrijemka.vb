@@ -154,10 +154,14 @@ Partial Public Class frmSelectPrijemka
         ' TopMost is dropped so the modal dialog can appear above this form, then restored when it
         ' closes.
         Me.TopMost = False
-        Dim frm As New frmPrijemka(IDPrijemka)
-        frm.ShowDialog()
-        Me.TopMost = True
-        AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+        Try
+            Dim frm As New frmPrijemka(IDPrijemka)
+            frm.ShowDialog()
+            frm.Dispose()
+        Finally
+            Me.TopMost = True
+            AddHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
+        End Try
         Current.BarCodeScanner.ScannerActivate = True
     End Sub
 
