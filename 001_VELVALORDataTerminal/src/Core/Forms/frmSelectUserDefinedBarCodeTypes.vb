@@ -76,7 +76,8 @@ Public Class frmSelectUserDefinedBarCodeTypes
         Try
             ' Only generated type buttons live in pnlButtons; errors are swallowed so closing is
             ' never blocked.
-            For Each btn As Object In pnlButtons.Controls
+            For i As Integer = pnlButtons.Controls.Count - 1 To 0 Step -1
+                Dim btn As Object = pnlButtons.Controls(i)
                 RemoveHandler DirectCast(btn, Button).Click, AddressOf btnClick
                 DirectCast(btn, Button).Dispose()
             Next
