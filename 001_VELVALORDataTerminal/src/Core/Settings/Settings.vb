@@ -55,7 +55,7 @@ Public Class UI
                 If oXmlDoc.SelectSingleNode("VELVALOR.DataTerminal").SelectSingleNode("Settings").Attributes.ItemOf("WebServicePassword") IsNot Nothing Then
                     sWebsServicePassword = oXmlDoc.SelectSingleNode("VELVALOR.DataTerminal").SelectSingleNode("Settings").Attributes.ItemOf("WebServicePassword").Value
                 Else
-                    sWebsServicePassword = 9999
+                    sWebsServicePassword = ""
                 End If
                 sUserName = ""
                 If oXmlDoc.SelectSingleNode("VELVALOR.DataTerminal").SelectSingleNode("Settings").Attributes.ItemOf("UserName") IsNot Nothing Then
