@@ -240,7 +240,8 @@ Public Class frmMain
                 Me.TopMost = True
             End If
         Catch ex As Exception
-
+            [Error].Show(ex.ToString)
+            Me.TopMost = True
         End Try
 
     End Sub
@@ -334,6 +335,7 @@ Public Class frmMain
             If DialogResult = Windows.Forms.DialogResult.OK Then
                 Dim frmNacteniCSVSeznamu As New Core.Forms.frmScanCSVList(CustomerID)
                 frmNacteniCSVSeznamu.ShowDialog()
+                frmNacteniCSVSeznamu.Dispose()
             End If
 
         Catch ex As Exception
@@ -359,6 +361,7 @@ Public Class frmMain
                     ' is still alive; it is disposed only after the inventory form closes.
                     Dim frmInventura As New Core.Forms.frmInventura(frmInventuraPrepare.ColInventuraItem, frmInventuraPrepare.ColProduktySady, frmInventuraPrepare.Popis)
                     frmInventura.ShowDialog()
+                    frmInventura.Dispose()
                 End If
                 frmInventuraPrepare.Dispose()
             End If
