@@ -149,11 +149,16 @@ Public Class DatabaseTests
     <Fact>
     Public Sub PredPrijemka_CteniZapisAVymazani()
         Dim Db = Databaze("INSERT INTO PREDP_HL (DOKLAD, FIRMA, PRIJEMKA) VALUES (40, 'Beta', 0)",
-                          "INSERT INTO PREDP_PL (ID, DOKLAD, JKPOV, DODAL, OCEKAVANO) VALUES ('Q1', 40, 'SRB-4X40', 20, 50), ('Q2', 40, 'KLA-1', 10, 5)")
+                          "INSERT INTO PREDP_PL (ID, DOKLAD, JKPOV, DODAL, OCEKAVANO) VALUES ('Q1', 40, 'SRB-4X40', 20, 50), ('Q2', 40, 'KLA-1', 10, 5)",
+                          "INSERT INTO PREDP_HL (DOKLAD, FIRMA) VALUES (41, 'Gama')", "INSERT INTO PREDP_PL (ID, DOKLAD, JKPOV, DODAL, OCEKAVANO) VALUES ('Q3', 41, 'kla-2', 10, NULL)",
+                          "INSERT INTO BARCODE VALUES ('KLA-2', 10, '8590000000048')")
         Using s = Server(Db)
             Assert.Equal(55D, s.Sluzba.GetPredPrijemka(Heslo, 40).PredPrijemka.PocetKusu)
             Dim d = s.Sluzba.GetPredPrijemkaDetails(Heslo, 40)
             Assert.Equal({50D, 5D}, d.PredPrijemkaItems.OrderBy(Function(i) i.IDDB).Select(Function(i) i.Ocekavano))
+            ' A line with its code in lower case and no expected quantity: with its barcode, expecting 0.
+            Dim q = Assert.Single(s.Sluzba.GetPredPrijemkaDetails(Heslo, 41).PredPrijemkaItems)
+            Assert.Equal({"KLA-2", "0", "8590000000048"}, {q.JKPOV, CStr(q.Ocekavano), Assert.Single(q.BarCodes)})
             s.Sluzba.UpdatePredPrijemkaPolozka(Heslo, "Q1", PredPrijemkaTypZapisu.Dodano, 2.5, 3)
             s.Sluzba.UpdatePredPrijemkaPolozka(Heslo, "Q1", PredPrijemkaTypZapisu.Dodano, 2, 3)
             s.Sluzba.UpdatePredPrijemkaPolozka(Heslo, "Q1", PredPrijemkaTypZapisu.Poskozeno, 1, 3)

@@ -113,7 +113,7 @@ Partial Public Class APSIWCFService
             ' Each BARCODE row and each dodbalkody row multiply the PRIJ_PL row. One item with 2
             ' EANs and 3 set rows arrives as 6 rows, so items, EANs and sets are each deduplicated
             ' below. JKPOV is uppercased only on the barcode tables' side of the join.
-            vCommand.CommandText = "Select PRIJ_PL.ID ,PRIJ_PL.JKPOV, PRIJ_PL.DODAL, PRIJ_PL.NAZEV, PRIJ_PL.POZNAMPL,PRIJ_PL.MNOZSTVI, VYR.NAZEV_TCD,PRIJ_PL.SKLAD, BC.EAN, SADY.dodbal_kod, SADY.barcode, SADY.barcode_pr" & " FROM PRIJ_PL LEFT JOIN VYROBCI VYR On VYR.CISLO_TCD = PRIJ_PL.DODAL LEFT JOIN BARCODE BC ON UPPER(BC.JKPOV)=PRIJ_PL.JKPOV And BC.DODAL=PRIJ_PL.DODAL LEFT JOIN dodbalkody SADY ON UPPER(SADY.JKPOV)=PRIJ_PL.JKPOV And SADY.DODAL=PRIJ_PL.DODAL WHERE PRIJ_PL.DOKLAD=" & IDDoklad
+            vCommand.CommandText = "Select PRIJ_PL.ID ,PRIJ_PL.JKPOV, PRIJ_PL.DODAL, PRIJ_PL.NAZEV, PRIJ_PL.POZNAMPL,PRIJ_PL.MNOZSTVI, VYR.NAZEV_TCD,PRIJ_PL.SKLAD, BC.EAN, SADY.dodbal_kod, SADY.barcode, SADY.barcode_pr" & " FROM PRIJ_PL LEFT JOIN VYROBCI VYR On VYR.CISLO_TCD = PRIJ_PL.DODAL LEFT JOIN BARCODE BC ON UPPER(BC.JKPOV)=UPPER(PRIJ_PL.JKPOV) And BC.DODAL=PRIJ_PL.DODAL LEFT JOIN dodbalkody SADY ON UPPER(SADY.JKPOV)=UPPER(PRIJ_PL.JKPOV) And SADY.DODAL=PRIJ_PL.DODAL WHERE PRIJ_PL.DOKLAD=" & IDDoklad
             vDataReader = vCommand.ExecuteReader
 
             Dim iD As String

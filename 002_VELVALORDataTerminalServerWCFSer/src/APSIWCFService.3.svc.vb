@@ -71,8 +71,8 @@ Partial Public Class APSIWCFService
                 " SADY.dodbal_kod, SADY.barcode, SADY.barcode_pr" &
                 " FROM PREDP_PL" &
                 " LEFT JOIN VYROBCI VYR On VYR.CISLO_TCD = PREDP_PL.DODAL" &
-                " LEFT JOIN BARCODE BC On UPPER(BC.JKPOV)=PREDP_PL.JKPOV And BC.DODAL=PREDP_PL.DODAL" &
-                " LEFT JOIN dodbalkody SADY On UPPER(SADY.JKPOV)=PREDP_PL.JKPOV And SADY.DODAL=PREDP_PL.DODAL" &
+                " LEFT JOIN BARCODE BC On UPPER(BC.JKPOV)=UPPER(PREDP_PL.JKPOV) And BC.DODAL=PREDP_PL.DODAL" &
+                " LEFT JOIN dodbalkody SADY On UPPER(SADY.JKPOV)=UPPER(PREDP_PL.JKPOV) And SADY.DODAL=PREDP_PL.DODAL" &
                 " WHERE PREDP_PL.DOKLAD=" & IDDoklad
 
             rd = cmd.ExecuteReader()
@@ -83,11 +83,11 @@ Partial Public Class APSIWCFService
                 Dim IDDB As String = Trim(rd("ID") & "")
 
                 If Not Polozky.ContainsKey(IDDB) Then
-                    ' A null OCEKAVANO makes CDec fail, and the whole call then returns Error. The
-                    ' fields read through Val treat null as 0 instead.
+                    ' A null OCEKAVANO is read through Val as 0, like the other fields read through
+                    ' Val.
                     Polozky.Add(IDDB, New PredPrijemkaItem(IDDB, Trim(rd("JKPOV") & "").ToUpper, Val(rd("DODAL") & ""),
                                                            Trim(rd("NAZEV_TCD") & ""), Trim(rd("NAZEV") & ""),
-                                                           Trim(rd("POZNAMPL") & ""), CDec(rd("OCEKAVANO") & ""),
+                                                           Trim(rd("POZNAMPL") & ""), CDec(Val(rd("OCEKAVANO") & "")),
                                                            Val(rd("SKLAD") & ""), New List(Of String)(), New List(Of SadaCarKodu)()))
                 End If
 

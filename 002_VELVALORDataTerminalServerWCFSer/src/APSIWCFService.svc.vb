@@ -135,8 +135,8 @@ Partial Public Class APSIWCFService
             cmd.CommandText = "SELECT EXPED_PL.ID, EXPED_PL.JKPOV, EXPED_PL.DODAL, EXPED_PL.NAZEV, EXPED_PL.NAZEV2, EXPED_PL.NAZEV3, EXPED_PL.POZNAMPL, EXPED_PL.MNOZSTVI, VYR.NAZEV_TCD,EXPED_PL.SKLAD, BC.EAN, SADY.dodbal_kod, SADY.barcode , SADY.barcode_pr " &
                                "FROM EXPED_PL " &
                                "LEFT JOIN VYROBCI VYR On VYR.CISLO_TCD  = EXPED_PL.DODAL " &
-                               "LEFT JOIN BARCODE BC ON UPPER(BC.JKPOV)=EXPED_PL.JKPOV And BC.DODAL=EXPED_PL.DODAL " &
-                               "LEFT JOIN dodbalkody SADY ON UPPER(SADY.JKPOV)=EXPED_PL.JKPOV And SADY.DODAL=EXPED_PL.DODAL " &
+                               "LEFT JOIN BARCODE BC ON UPPER(BC.JKPOV)=UPPER(EXPED_PL.JKPOV) And BC.DODAL=EXPED_PL.DODAL " &
+                               "LEFT JOIN dodbalkody SADY ON UPPER(SADY.JKPOV)=UPPER(EXPED_PL.JKPOV) And SADY.DODAL=EXPED_PL.DODAL " &
                                "WHERE EXPED_PL.HL_AI=" & IDExpedice
             dr = cmd.ExecuteReader
 
