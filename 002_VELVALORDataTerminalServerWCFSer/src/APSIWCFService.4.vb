@@ -44,7 +44,7 @@ Partial Public Class APSIWCFService
             SQLCommand.Parameters.Add("@p1", Data.OleDb.OleDbType.Integer).Value = IDExpedice
             ' The position is one more than the highest por_bal of this shipment. A shipment
             ' with no parcels gives NULL there, which Val turns into 0, so the first parcel
-            ' gets 1. A read error there also returns 0, so it likewise yields 1.
+            ' gets 1. A read error there is raised, so the call returns Error.
             SQLCommand.Parameters.Add("@p2", Data.OleDb.OleDbType.Integer).Value = GetBalikPoradi(IDExpedice) + 1
             SQLCommand.Parameters.Add("@p3", Data.OleDb.OleDbType.BSTR).Value = KodBaleni
             SQLCommand.Parameters.Add("@p4", Data.OleDb.OleDbType.Decimal).Value = Vaha
@@ -94,13 +94,13 @@ Partial Public Class APSIWCFService
         Try
 
             SQLCommand.CommandText = "SELECT max(por_bal) from EXPED_BL WHERE hl_ai = " & IDExpedice
-            ' Val of NULL & "" is 0, so a shipment with no parcels and a query error both
-            ' return 0.
+            ' Val of NULL & "" is 0, so a shipment with no parcels returns 0. A query error
+            ' is logged and raised to the caller.
             Return Val(SQLCommand.ExecuteScalar & "")
 
         Catch ex As Exception
             Debug.ErrorLogger("GetBalikPoradi", ex.ToString)
-            Return 0
+            Throw
         Finally
             Me.Close(SQLCommand)
         End Try
