@@ -64,6 +64,7 @@ Public Class frmMain
             btnZastavit.Enabled = True
 
         Catch ex As Exception
+            If iselfHost IsNot Nothing Then iselfHost.Abort()
             MsgBox(ex.ToString)
         End Try
 
