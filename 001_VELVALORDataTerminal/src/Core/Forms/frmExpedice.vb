@@ -147,7 +147,7 @@ Public Class frmExpedice
         RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
     End Sub
 
-    Private Sub frmSettings_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmExpedice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             If e.KeyCode = System.Windows.Forms.Keys.Left Then
                 ' The click handlers are called directly, so checking Enabled keeps the keys in
@@ -171,7 +171,7 @@ Public Class frmExpedice
         End Try
     End Sub
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmExpedice_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' F14 opens manual entry and F15 opens the cancel dialog.
             If e.KeyCode = System.Windows.Forms.Keys.F14 Then

@@ -30,7 +30,7 @@ Public Class frmExpediceFinish
         Hardware.Sound.PlayWavTone(Hardware.Sound.SoundType.Select)
     End Sub
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmExpediceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' Only F14 closes the form; all other keys are ignored.
             If e.KeyCode = Windows.Forms.Keys.F14 Then

@@ -43,7 +43,7 @@ Public Class frmExpediceMnozstvi
      
     End Sub
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmExpediceMnozstvi_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             ' F14 acts as OK and F15 as Back.
             If e.KeyCode = Keys.F14 Then btnOK_Click(Me, New EventArgs)

@@ -144,7 +144,7 @@ Public Class frmExpediceSada
     End Sub
 
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmExpediceSada_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             Select Case e.KeyCode
                 Case Keys.F15 'Zpět

@@ -21,7 +21,7 @@ Public Class frmExpediceStorno
         KeyPreview = False
     End Sub
 
-    Private Sub frmMain_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmExpediceStorno_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         ' F14 answers Yes with a beep and F15 answers No, matching the two buttons.
         If (e.KeyCode = Keys.F14) Then
             Beep()

@@ -203,7 +203,7 @@ Public Class frmIdentifikaceZbozi
 #End Region
 
 #Region "Key events"
-    Private Sub frmSettings_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmIdentifikaceZbozi_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' 37 to 40 are the Left, Up, Right and Down key codes. Left and Up both page back;
             ' Right and Down both page forward.
@@ -231,7 +231,7 @@ Public Class frmIdentifikaceZbozi
         End Try
     End Sub
 
-    Private Sub frmSettings_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmIdentifikaceZbozi_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' 125 and 126 are the F14 and F15 key codes. F14 opens the shelf editor and F15 leaves
             ' the screen.

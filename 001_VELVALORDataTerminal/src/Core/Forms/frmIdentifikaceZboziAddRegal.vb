@@ -73,7 +73,7 @@ Public Class frmIdentifikaceZboziAddRegal
     End Sub
 
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmIdentifikaceZboziAddRegal_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' F14 and F15 are the terminal's left and right softkeys, mapped to OK and Zpět.
             If e.KeyCode = Keys.F14 Then

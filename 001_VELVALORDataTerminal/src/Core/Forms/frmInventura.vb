@@ -116,7 +116,7 @@ Public Class frmInventura
             VELVALOR.DataTerminal.Core.Error.Show(exc.ToString)
         End Try
     End Sub
-    Private Sub frmScanUserID_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) _
+    Private Sub frmInventura_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) _
                                                                                        Handles MyBase.Closing
 
         Try
@@ -130,7 +130,7 @@ Public Class frmInventura
     End Sub
 
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, _
+    Private Sub frmInventura_KeyUp(ByVal sender As Object, _
                    ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 
         Try

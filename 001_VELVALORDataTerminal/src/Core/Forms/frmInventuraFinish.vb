@@ -27,7 +27,7 @@ Public Class frmInventuraFinish
         Hardware.Sound.PlayWavTone(Sound.SoundType.Select)
     End Sub
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmInventuraFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             Select Case e.KeyCode
                 Case Is = 125 ' menu

@@ -9,11 +9,11 @@ Public Class frmInventuraUkoncit
         ' answer.
         Me.KeyPreview = True
     End Sub
-    Private Sub frmExpediceStorno_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmInventuraUkoncit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Me.KeyPreview = False
     End Sub
 
-    Private Sub frmMain_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmInventuraUkoncit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' F14 answers Yes with a beep and F15 answers No; both close the form through the button
         ' handlers.
         If e.KeyCode = Keys.F14 Then

@@ -9,7 +9,7 @@ Public Class frmKonec
         KeyPreview = True
     End Sub
 
-    Private Sub frmMain_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmKonec_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' F14 means yes and F15 means no, each routed through its button's handler.
         If e.KeyCode = Keys.F14 Then
             Beep()

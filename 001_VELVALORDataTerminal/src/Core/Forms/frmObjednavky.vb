@@ -100,7 +100,7 @@ Public Class frmObjednavky
     ''' KeyPreview is set in the constructor, so these keys reach the form before the focused
     ''' control.
     ''' </summary>
-    Private Sub frmPrijemkaObjednavky_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmObjednavky_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         If (e.KeyCode = Keys.F2) Then Call Me.btnBox_Click(Me, New System.EventArgs)
         If (e.KeyCode = Keys.Left) AndAlso _
             Me.btnLeft.Enabled Then Call Me.btnLeft_Click(Me, New System.EventArgs)
@@ -154,7 +154,7 @@ Public Class frmObjednavky
     ''' <summary>
     ''' F14 and F15 are handled on key up and act like OK and Zpět.
     ''' </summary>
-    Private Sub frmPrijemkaObjednavky_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmObjednavky_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             If (e.KeyCode = Keys.F14) Then Call Me.btnOK_Click(Me, New System.EventArgs)
             If (e.KeyCode = Keys.F15) Then Call Me.btnZpet_Click(Me, New System.EventArgs)

@@ -103,11 +103,11 @@ Public Class frmPredPrijemka
         End Try
     End Sub
 
-    Private Sub frmExpedice_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmPredPrijemka_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
     End Sub
 
-    Private Sub frmSettings_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmPredPrijemka_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' Left and Up both go to the previous item; Right and Down both go to the next. The
             ' same Enabled rule as the buttons applies.
@@ -135,7 +135,7 @@ Public Class frmPredPrijemka
         End Try
     End Sub
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPredPrijemka_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' F14 is the same as manual entry and F15 the same as Konec.
             If e.KeyCode = System.Windows.Forms.Keys.F14 Then

@@ -37,7 +37,7 @@ Public Class frmPredPrijemkaHotovo
     End Sub
 
 
-    Private Sub frmPrijemkaFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmPredPrijemkaHotovo_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             'zarazka
             If e.KeyCode = Keys.F14 Then

@@ -52,7 +52,7 @@ Public Class frmPredPrijemkaMnozstvi
         Me.nmInteger.SelectAll()
         Me.nmInteger.Focus()
     End Sub
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPredPrijemkaMnozstvi_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' The hardware keys go through the same handlers as the buttons, so the same
             ' validation applies.

@@ -19,11 +19,11 @@ Public Class frmPredPrijemkaUkoncit
 
     End Sub
 
-    Private Sub frmExpediceStorno_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmPredPrijemkaUkoncit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Me.KeyPreview = False
     End Sub
 
-    Private Sub frmMain_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPredPrijemkaUkoncit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' F14 answers Yes and F15 answers No, through the same handlers as the buttons.
         If e.KeyCode = System.Windows.Forms.Keys.F14 Then
             Beep()

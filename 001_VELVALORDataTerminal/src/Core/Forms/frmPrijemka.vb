@@ -198,7 +198,7 @@ Namespace Core.Forms
 #Region "Form events"
 
         ''' <summary>Před uzavřením uvolní zachycení čárových kódů</summary>
-        Private Sub frmExpedice_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        Private Sub frmPrijemka_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
             ' The scanner is shared through Current, so without this the closed form would keep
             ' receiving scans.
             RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
@@ -208,7 +208,7 @@ Namespace Core.Forms
 
 #Region "KeyDown"
         ''' <summary>Klávesová zkratka</summary>
-        Private Sub frmSettings_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Private Sub frmPrijemka_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
             Try
                 ' KeyPreview, set in the constructor, lets these keys reach the form even when a
                 ' button has focus. Up and Left go back, Down and Right go forward.
@@ -245,7 +245,7 @@ Namespace Core.Forms
 
 #Region "KeyUp"
         ''' <summary>Klávesová zkratka</summary>
-        Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+        Private Sub frmPrijemka_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
             Try
                 If e.KeyCode = Keys.F14 Then
                     btnRucniZadani_Click(Me, New EventArgs)

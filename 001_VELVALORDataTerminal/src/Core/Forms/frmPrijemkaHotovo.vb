@@ -27,7 +27,7 @@ Public Class frmPrijemkaHotovo
         Sound.PlayWavTone(Sound.SoundType.Select)
     End Sub
 
-    Private Sub frmPrijemkaFinish_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPrijemkaHotovo_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' F14 acts like tapping OK.
             If e.KeyCode = Keys.F14 Then

@@ -52,7 +52,7 @@ Public Class frmPrijemkaMnozstvi
     End Sub
 
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPrijemkaMnozstvi_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' F14 runs the same validation as OK, and F15 acts like Zpět.
             If (e.KeyCode = System.Windows.Forms.Keys.F14) Then

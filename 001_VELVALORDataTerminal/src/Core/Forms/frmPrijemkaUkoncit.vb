@@ -18,12 +18,12 @@ Public Class frmPrijemkaUkoncit
         End If
     End Sub
 
-    Private Sub frmExpediceStorno_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmPrijemkaUkoncit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Me.KeyPreview = False
     End Sub
 
 
-    Private Sub frmMain_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmPrijemkaUkoncit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' F14 means Yes (with a beep), F15 means No, through the same handlers as the buttons.
         If (e.KeyCode = Keys.F14) Then Beep() : Me.btnAno_Click(Me, New System.EventArgs)
         If (e.KeyCode = Keys.F15) Then Me.btnNe_Click(Me, New System.EventArgs)

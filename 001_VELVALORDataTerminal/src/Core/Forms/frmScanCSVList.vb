@@ -52,7 +52,7 @@ Public Class frmScanCSVList
         End Try
     End Sub
 
-    Private Sub frmScanUserID_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmScanCSVList_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             System.Windows.Forms.Application.DoEvents()
             Me.KeyPreview = False
@@ -63,7 +63,7 @@ Public Class frmScanCSVList
         End Try
     End Sub
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmScanCSVList_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyUp
         Try
             If e.KeyCode = Keys.F14 Then
                 btnOdeslat_Click(Me, New EventArgs())

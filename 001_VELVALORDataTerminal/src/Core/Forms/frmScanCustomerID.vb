@@ -60,7 +60,7 @@ Public Class frmScanCustomerID
     ''' <summary>
     ''' Undoes the setup done in New, so later scans stop reaching this form once it closes.
     ''' </summary>
-    Private Sub frmScanUserID_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmScanCustomerID_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             Me.KeyPreview = False
             Application.DoEvents()
@@ -72,7 +72,7 @@ Public Class frmScanCustomerID
         End Try
     End Sub
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmScanCustomerID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             If e.KeyCode = Keys.F14 Then
                 btnDalsi_Click(Me, New EventArgs)

@@ -87,7 +87,7 @@ Public Class frmSelectExpedice
     ''' The listener added in the constructor must be removed here. Otherwise the shared scanner
     ''' keeps calling a closed form.
     ''' </summary>
-    Private Sub frmScanUserID_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmSelectExpedice_Closing(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.Closing
 
         Try
             ' Remove listener
@@ -102,7 +102,7 @@ Public Class frmSelectExpedice
     ''' KeyUp reaches the form because KeyPreview is set. F15 goes back and F14 opens the manual
     ''' selection.
     ''' </summary>
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmSelectExpedice_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             Select Case e.KeyCode
 

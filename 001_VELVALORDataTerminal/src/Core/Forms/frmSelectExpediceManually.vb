@@ -107,7 +107,7 @@ Public Class frmSelectExpediceManually
         End Try
     End Sub
 
-    Private Sub frmSettings_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub frmSelectExpediceManually_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' Starting needs an enabled btnSelect. F15 cancels in every state.
             If e.KeyCode = Keys.F14 AndAlso Me.btnSelect.Enabled Then

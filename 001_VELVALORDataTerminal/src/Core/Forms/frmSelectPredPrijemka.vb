@@ -75,7 +75,7 @@ Public Class frmSelectPredPrijemka
         End Try
     End Sub
 
-    Private Sub frmScanUserID_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmSelectPredPrijemka_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             'Odebrani obslužných událostí.
             RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
@@ -84,7 +84,7 @@ Public Class frmSelectPredPrijemka
         End Try
     End Sub
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmSelectPredPrijemka_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             ' Hardware key F15 acts like the Back button.
             If e.KeyCode = Keys.F15 Then btnZpet_Click(Me, New System.EventArgs)

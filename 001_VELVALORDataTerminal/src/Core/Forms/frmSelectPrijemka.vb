@@ -98,7 +98,7 @@ Partial Public Class frmSelectPrijemka
 
 #Region "Closing"
 
-    Private Sub frmScanUserID_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub frmSelectPrijemka_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             ' The scanner object outlives this form, so the handler must be removed here or scans
             ' keep calling into a closed form.
@@ -116,7 +116,7 @@ Partial Public Class frmSelectPrijemka
 
 #Region "Key Up"
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmSelectPrijemka_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' The F15 hardware key acts the same as the Zpět button.
             If e.KeyCode = System.Windows.Forms.Keys.F15 Then

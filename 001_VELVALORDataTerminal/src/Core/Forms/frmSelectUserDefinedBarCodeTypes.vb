@@ -89,7 +89,7 @@ Public Class frmSelectUserDefinedBarCodeTypes
 
 #Region "Standard Buttons"
 
-    Private Sub frmScanUserID_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmSelectUserDefinedBarCodeTypes_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         Try
             If e.KeyCode = Keys.F14 Then btnDefault_Click(Me, New System.EventArgs)
             If e.KeyCode = Keys.F15 Then btnBack_Click(Me, New System.EventArgs)

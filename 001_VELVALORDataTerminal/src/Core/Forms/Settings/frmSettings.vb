@@ -101,7 +101,7 @@ Public Class frmSettings
         End Try
     End Sub
 
-    Private Sub frmAppSettings_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub frmSettings_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         RemoveHandler Current.BarCodeScanner.BarCodeScanner, AddressOf Barcode_BarCodeScanner
         Current.BarCodeScanner.ScannerActivate = False
     End Sub

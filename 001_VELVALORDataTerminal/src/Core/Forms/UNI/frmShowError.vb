@@ -24,7 +24,7 @@ Public Class frmShowError
 
 #Region "Standard Buttons"
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
+    Private Sub frmShowError_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
             ' F14 acts as OK; any error is ignored so the error screen raises no further error.
             If e.KeyCode = Keys.F14 Then btnOK_Click(Me, New System.EventArgs)

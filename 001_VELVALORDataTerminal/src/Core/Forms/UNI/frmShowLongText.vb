@@ -30,7 +30,7 @@ Public Class frmShowLongText
 
     End Sub
 
-    Private Sub frmPrevodPoziceFinish_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
+    Private Sub frmShowLongText_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
                     Handles Me.KeyUp
         Try
             Select Case e.KeyCode
