@@ -205,18 +205,17 @@ Public Class frmIdentifikaceZbozi
 #Region "Key events"
     Private Sub frmIdentifikaceZbozi_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
-            ' 37 to 40 are the Left, Up, Right and Down key codes. Left and Up both page back;
-            ' Right and Down both page forward.
-            If e.KeyCode = 37 Then 'Šipka <=
+            ' Left and Up both page back; Right and Down both page forward.
+            If e.KeyCode = Windows.Forms.Keys.Left Then 'Šipka <=
                 If btnLeft.Enabled Then btnLeft_Click(Me, New EventArgs)
             End If
-            If e.KeyCode = 38 Then 'Šipka nahoru
+            If e.KeyCode = Windows.Forms.Keys.Up Then 'Šipka nahoru
                 If btnLeft.Enabled Then btnLeft_Click(Me, New EventArgs)
             End If
-            If e.KeyCode = 39 Then 'Šipka =>
+            If e.KeyCode = Windows.Forms.Keys.Right Then 'Šipka =>
                 If btnRight.Enabled Then btnRight_Click(Me, New EventArgs)
             End If
-            If e.KeyCode = 40 Then 'Šipka dolu
+            If e.KeyCode = Windows.Forms.Keys.Down Then 'Šipka dolu
                 If btnRight.Enabled Then btnRight_Click(Me, New EventArgs)
             End If
 
@@ -233,13 +232,12 @@ Public Class frmIdentifikaceZbozi
 
     Private Sub frmIdentifikaceZbozi_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Try
-            ' 125 and 126 are the F14 and F15 key codes. F14 opens the shelf editor and F15 leaves
-            ' the screen.
-            If e.KeyCode = 125 Then
+            ' F14 opens the shelf editor and F15 leaves the screen.
+            If e.KeyCode = Windows.Forms.Keys.F14 Then
                 txtRegal_Click(Me, New EventArgs)
 
             End If
-            If e.KeyCode = 126 Then
+            If e.KeyCode = Windows.Forms.Keys.F15 Then
                 btnZpet_Click(Me, New EventArgs)
             End If
         Catch ex As Exception

@@ -74,8 +74,8 @@ Public Class frmSymbologySet
         Try
             ' Exceptions from saving or restarting the scanner are caught here for the key path
             ' only, not for button clicks.
-            If e.KeyCode = 125 Then btnUlozit_Click(Me, New System.EventArgs)
-            If e.KeyCode = 126 Then btnStorno_Click(Me, New System.EventArgs)
+            If e.KeyCode = Keys.F14 Then btnUlozit_Click(Me, New System.EventArgs)
+            If e.KeyCode = Keys.F15 Then btnStorno_Click(Me, New System.EventArgs)
         Catch ex As Exception
             [Error].Show(ex.ToString)
         End Try
