@@ -224,7 +224,7 @@ Partial Public Class APSIWCFService
             If VerifyWebServicePassword(WebServicePassword) = False Then : Return New GetObjednavkyResponse(Enums.StatusInfo.WebServicePasswordFailed, "WebServicePasswordFailed", Nothing) : End If
 
             Dim vObjednavkyList As New List(Of Objednavka)
-            Dim vobjChceck As New Collection
+            Dim vobjCheck As New Collection
             Dim vIndex As Integer = 0
             ' Only order lines with an empty UC_DRUH and a UC_DOKLAD of 0 take part. NVL turns
             ' receipt lines with no matching order into -1, and the outer WHERE drops them.
@@ -267,16 +267,16 @@ Partial Public Class APSIWCFService
                 ' share its DODAL and JKPOV. Only the first row is kept. Because rows come ordered
                 ' by Datum, SortIndex runs 1, 2, 3 in date order. Collection.Add throws on a
                 ' duplicate key, so the Contains check must come first.
-                If vobjChceck.Contains(vID) = False Then
+                If vobjCheck.Contains(vID) = False Then
                     vIndex = vIndex + 1
                     vitem.SortIndex = vIndex
-                    vobjChceck.Add(vitem, vID)
+                    vobjCheck.Add(vitem, vID)
                     vObjednavkyList.Add(vitem)
                 End If
             End While
 
-            vobjChceck.Clear()
-            vobjChceck = Nothing
+            vobjCheck.Clear()
+            vobjCheck = Nothing
 
             If vObjednavkyList.Count > 0 Then
                 Return New GetObjednavkyResponse(Enums.StatusInfo.OK, "", vObjednavkyList)

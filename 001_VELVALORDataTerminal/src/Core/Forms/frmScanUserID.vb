@@ -44,13 +44,13 @@ Public Class frmScanUserID
             ' settings.
             Dim xUserID As Integer = Strings.Strings.GetIDFromBarCodeStringInteger(Code.Original, Current.AppSettings.PoziceUzivatele)
 
-            Dim xRespwponse As GetUserInfoResponse = Current.WebService.GetUserInfo(Current.AppSettings.WebServicePassword, xUserID)
-            Select Case xRespwponse.Status
+            Dim xResponse As GetUserInfoResponse = Current.WebService.GetUserInfo(Current.AppSettings.WebServicePassword, xUserID)
+            Select Case xResponse.Status
 
                 Case StatusInfo.OK
                     Sound.PlayWavTone(Sound.SoundType.OK)
                     Current.AppSettings.UserID = xUserID
-                    Current.AppSettings.UserName = xRespwponse.UserInfo.Jmeno
+                    Current.AppSettings.UserName = xResponse.UserInfo.Jmeno
                     ' Saved only after both values are set, so they are stored together.
                     Core.Settings.UI.SaveAppSettings()
                     CloseForm()

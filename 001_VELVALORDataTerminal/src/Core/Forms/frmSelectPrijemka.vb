@@ -51,15 +51,15 @@ Partial Public Class frmSelectPrijemka
                 Me.Refresh()
 
                 cid = GetIDFromBarCodeStringLong(Code.Original, Current.AppSettings.PozicePrijemka)
-                Dim respose As GetPrijemkaResponse
-                respose = Current.WebService.GetPrijemka(Current.AppSettings.WebServicePassword, cid)
+                Dim response As GetPrijemkaResponse
+                response = Current.WebService.GetPrijemka(Current.AppSettings.WebServicePassword, cid)
 
-                Select Case respose.Status
+                Select Case response.Status
 
                     Case StatusInfo.OK
                         ' The receipt screen gets the document number from the response, not the
                         ' ID parsed from the barcode.
-                        RunPrijem(respose.Prijemka.Doklad)
+                        RunPrijem(response.Prijemka.Doklad)
                     Case Else
                         btnWarning.Text = "!!! Neplatný kód příjemky !!!"
                         btnWarning.Visible = True
