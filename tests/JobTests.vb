@@ -59,8 +59,9 @@ Public Class JobTests
 
     ''' <summary>
     ''' Steps split by "|": "=n" types n into the quantity field, "x_Click" presses that button or
-    ''' key handler (a message box, having none, is closed), the text of a button in pnlButtons taps
-    ''' it, anything else is a scanned code.
+    ''' key handler (a message box, having none, is closed); on a message box or file dialog (they
+    ''' have no name) a path is typed into the file name and other text taps that button; the text
+    ''' of a button in pnlButtons taps it, anything else is a scanned code.
     ''' </summary>
     Private Shared Sub Proved(f As Windows.Forms.Form, Kroky As String)
         For Each k In Kroky.Split({"|"c}, StringSplitOptions.RemoveEmptyEntries)
@@ -68,6 +69,10 @@ Public Class JobTests
                 CType(f.Controls.Find("nmInteger", True)(0), Windows.Forms.NumericUpDown).Value = CDec(k.Substring(1))
             ElseIf k.Contains("_Click") Then
                 If Metoda(f, k) Is Nothing Then f.Close() Else Metoda(f, k).Invoke(f, {f, EventArgs.Empty})
+            ElseIf f.Name = "" AndAlso IO.Path.IsPathRooted(k) Then
+                f.Controls.OfType(Of Windows.Forms.ComboBox).First(Function(c) c.Text = "").Text = k
+            ElseIf f.Name = "" Then
+                f.Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = k).PerformClick()
             ElseIf Metoda(f, "Barcode_BarCodeScanner") Is Nothing Then
                 f.Controls.Find("pnlButtons", True)(0).Controls.OfType(Of Windows.Forms.Button).First(Function(b) b.Text = k).PerformClick()
             Else
@@ -125,11 +130,18 @@ Public Class JobTests
         Assert.Equal("OPL1:BOX-07", Sql("SELECT group_concat(ID||':'||BOX) FROM OBJED_PL WHERE BOX<>''"))
     End Sub
 
-    ' Goods list: repeated codes counted, sent as a CSV file named after the customer.
+    ' Goods list: repeated codes counted, sent as a CSV file named after the customer; the empty
+    ' list's row menu does nothing; the file, loaded with the delimiter left blank, is read back
+    ' (sent again under the same name, it is kept beside the first).
     <Fact>
     Public Sub SeznamCSV_OdeslanNaServer()
-        Spust(New frmScanCSVList("ZAK-42"), "8590000000017|8590000000024|8590000000017|btnOdeslat_Click")
+        Odpovedi("") = "Yes"
+        Spust(New frmScanCSVList("ZAK-42"), "grip_EditCount_Click|grid_DeleteRow_Click|8590000000017|8590000000024|8590000000017|btnOdeslat_Click")
         Assert.Equal("8590000000024;1" & vbLf & "8590000000017;2", Soubor("ZAK-42.txt"))
+        Current.AppSettings = New Settings.AppSettings("127.0.0.1", Server.Adresa.Port, Heslo, "Jan Novák", 1, 1, False, False, True, "", 4, 1, 4, 4, "TERM", True, False)
+        Odpovedi("") = IO.Path.Combine(Slozka, "ZAK-42.txt") & "|Open"
+        Spust(New frmScanCSVList(""), "mn_LoadFile_Click|8590000000031|btnOdeslat_Click")
+        Assert.Equal("8590000000024;1" & vbLf & "8590000000017;2" & vbLf & "8590000000031;1", Soubor(IO.Directory.GetFiles(Slozka, "ZAK-42_*")(0)))
     End Sub
 
     ' Stock-taking: the list from GetInventura, a set refused by its own code and counted by the

@@ -296,6 +296,9 @@ Public Class frmScanCSVList
             btnCustomerID.Text = iCustomerIdent
             ' The current list is discarded before reading, even if every line later fails.
             iProductsCol.Clear()
+            ' A blank delimiter setting falls back to ";", as when the list is written.
+            Dim Delimiter As String = Current.AppSettings.CSVDelimiter
+            If Trim(Delimiter).Length = 0 Then Delimiter = ";"
             Dim sr As StreamReader
             sr = New StreamReader([OF].FileName)
 
@@ -303,7 +306,7 @@ Public Class frmScanCSVList
                 Try
                     Dim blur As String = sr.ReadLine()
                     If Trim(blur).Length > 0 Then
-                        Dim radek() As String = Split(blur, Current.AppSettings.CSVDelimiter)
+                        Dim radek() As String = Split(blur, Delimiter)
                         ' Lines with fewer than two fields are skipped silently.
                         If radek.Length > 1 Then
                             Dim EAN As String = Trim(radek(0))
@@ -333,6 +336,8 @@ Public Class frmScanCSVList
     End Sub
 
     Private Sub grid_DeleteRow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnDeleteRow.Click
+        ' An empty list has no row to delete.
+        If iProductsCol.Count = 0 Then Exit Sub
         If MsgBox("Odstranit vybraný řádek?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             ' The key is rebuilt from the EAN in the current grid row. After deletion the
             ' selection returns to the first row.
@@ -344,6 +349,8 @@ Public Class frmScanCSVList
     End Sub
 
     Private Sub grip_EditCount_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnEditRow.Click
+        ' An empty list has no row to edit.
+        If iProductsCol.Count = 0 Then Exit Sub
         Me.TopMost = False
         Dim WF As New frmScanCSVListEditProduct("K_" & Trim(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)), Trim(DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)), CDec(DataGrid1.Item(DataGrid1.CurrentRowIndex, 1)))
         If WF.ShowDialog() = DialogResult.OK Then
