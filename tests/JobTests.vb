@@ -173,7 +173,9 @@ Public Class JobTests
     ' Receipt with orders switched on, none of them open: the load says so, the booking goes on to the end.
     <Fact>
     Public Sub Prijemka_ObjednavkyZapnuteBezOtevrenych()
-        Server.Sluzba.GetTestData(Heslo) ' the service makes its database on first use
+        ' The service makes its database on first use. Called off this thread: Mono's transport would
+        ' finish the call through the screens' SynchronizationContext, which waits here (see CFClientBase).
+        Threading.Tasks.Task.Run(Function() Server.Sluzba.GetTestData(Heslo)).Wait()
         Sql("UPDATE OBJED_PL SET UC_DOKLAD=1")
         Current.AppSettings = New Settings.AppSettings("127.0.0.1", Server.Adresa.Port, Heslo, "Jan Novák", 1, 1, False, False, True, ";", 4, 1, 4, 4, "TERM", True, True)
         Odpovedi("frmPrijemkaMnozstvi") = "=9|btnOK_Click"
